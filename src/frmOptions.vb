@@ -491,9 +491,9 @@ Public Class frmOptions
     Private Sub chkUpdates_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUpdates.CheckedChanged
         'Determines if the check box for updates has been selected.
         If chkUpdates.Checked = True Then
-            modVariables.Updates = True
+            modVariables.DownloadUpdateSignatures = True
         Else
-            modVariables.Updates = False
+            modVariables.DownloadUpdateSignatures = False
         End If
     End Sub
 

@@ -98,6 +98,12 @@ Public Class frmReport
   Private Sub btnBackFromStartup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBackFromStartup.Click
     AvertWizardOS_Cleanup.SelectedIndex = 1
   End Sub
+  Private Sub btnNextFromStartup_Click(ByVal sender As Object, ByVal e As EventArgs)
+    StartUpLoad.Apply()
+    lvwGPO.Items.Clear()
+    oscleanup.EnumerateKeys(lvwGPO)
+    AvertWizardOS_Cleanup.SelectedIndex = 3
+  End Sub
   Private Sub btnBackFromGPO_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBackFromGPO.Click
     ' Going back reloads the startup list the same way as arriving from the user settings page.
     StartUpLoad = New ralvelin_startup

@@ -7,6 +7,8 @@ Module modVariables
     'Global vairables
     'automation
     Friend RegistryCheck As Boolean = True
+    Friend WinHostsCheck As Boolean = False
+    Friend ProxySettingsResetCheck As Boolean = False
     Friend winHostsFileAction As String = String.Empty
     ''' <summary>
     ''' Unlike the fields around them, these three have no initializer, so they start as Nothing
