@@ -335,6 +335,19 @@ Partial Public Class frmMain
                 lblOSCleanup.Enabled = True
         End Select
     End Sub
+    Private Sub chkRemoveInfections_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRemoveInfections.CheckedChanged
+        Removals = chkRemoveInfections.Checked
+    End Sub
+    Private Sub chkUpdates_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUpdates.CheckedChanged
+        DownloadUpdateSignatures = chkUpdates.Checked
+    End Sub
+    Private Sub chkTagDrive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTagDrive.CheckedChanged
+        TaggedDriveSignatures = chkTagDrive.Checked
+        bxTaggedDrive.Enabled = chkTagDrive.Checked
+    End Sub
+    Private Sub chkLocalDirectories_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLocalDirectories.CheckedChanged
+        LocalDirectoriesSignatures = chkLocalDirectories.Checked
+    End Sub
 #End Region
 
 #Region "Update"

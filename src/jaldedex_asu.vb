@@ -247,7 +247,7 @@ Public Class jaldedex_asu
         Dim downloadProcess As New Process
         downloadProcess.StartInfo.WorkingDirectory = downloadToDirectory + "\ClamWin\bin"
         downloadProcess.StartInfo.FileName = "freshclam"
-        downloadProcess.StartInfo.Arguments = "--datadir=""" + downloadToDirectory + "\ClamWin\db"
+        downloadProcess.StartInfo.Arguments = "--datadir=""" + downloadToDirectory + "\ClamWin\db"""
 
         Return downloadProcess
     End Function

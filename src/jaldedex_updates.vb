@@ -74,7 +74,7 @@ Public Class jaldedex_updates
         Dim clamwin_gen As New Process()
         clamwin_gen.StartInfo.WorkingDirectory = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT\ClamWin\bin"
         clamwin_gen.StartInfo.FileName = "freshclam"
-        clamwin_gen.StartInfo.Arguments = "--datadir=""" & Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT\ClamWin\db"
+        clamwin_gen.StartInfo.Arguments = "--datadir=""" & Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT\ClamWin\db"""
 
         Return clamwin_gen
 

@@ -1,15 +1,11 @@
 Imports Microsoft.Win32
 
+<Collection("AVERT")>
 Public Class StartTests
 
     <Fact>
     Sub MainWindowMarksScannersThatAreNotDownloaded()
-        Dim scanners As String = Application.StartupPath & "/Scanners"
-        If Directory.Exists(scanners) Then Directory.Delete(scanners, True)
-        Directory.CreateDirectory(scanners & "/Asquared")
-        File.WriteAllText(scanners & "/Asquared/a2cmd.zip", "")
-        Directory.CreateDirectory(scanners & "/SpybotSD")
-        File.WriteAllText(scanners & "/SpybotSD/SpybotSD.zip", "")
+        Program.Prepare("Asquared", "SpybotSD")
 
         RunUI(Sub()
                   Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain

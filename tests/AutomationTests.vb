@@ -1,0 +1,126 @@
+Imports Microsoft.Win32
+
+<Collection("AVERT")>
+Public Class AutomationTests
+
+    ''' <summary>Runs Start on the Automation page and answers Yes; returns the steps shown.</summary>
+    Private Shared Function RunAutomation(ByVal main As AVERT.frmMain, ByVal start As Button) As List(Of String)
+        Dim steps As New List(Of String)
+        Whenever(Function()
+                     Dim progress As AVERT.frmAutomation = OpenForm(Of AVERT.frmAutomation)()
+                     If progress Is Nothing Then Return False
+                     AddHandler progress.lblTask.TextChanged, Sub()
+                                                                  SyncLock steps
+                                                                      steps.Add(progress.lblTask.Text)
+                                                                  End SyncLock
+                                                              End Sub
+                     Return True
+                 End Function)
+        Dim boxes As New Boxes(Function(text) DialogResult.Yes)
+        start.PerformClick()
+        WaitFor(Function() OpenForm(Of AVERT.frmReport)() IsNot Nothing)
+        Return steps
+    End Function
+
+    Private Shared Function RunLogs() As String
+        Return Directory.GetDirectories(AppData & "/Logs/IndividualLogs").Single()
+    End Function
+
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Sub BalancedRunSavesReportLogsAndRegistryBackup(ByVal removeInfections As Boolean)
+        Program.Prepare("Asquared", "ClamWin", "TrendMicro", "SpybotSD")
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\AVERT Test")
+            key.SetValue("Marker", "removals " & removeInfections)
+        End Using
+        Dim steps As List(Of String) = Nothing
+        RunUI(Sub()
+                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
+                  main.Show()
+                  main.chkRemoveInfections.Checked = removeInfections
+                  main.bxScans.SelectedIndex = 1
+                  steps = RunAutomation(main, main.btnScan)
+                  Dim report As AVERT.frmReport = OpenForm(Of AVERT.frmReport)()
+                  Assert.Equal({"Asquared Quick", "ClamWin Quick", "Trend Micro Blended", "Spybot S&D Quick"},
+                               report.lvwScanners.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(1).Text))
+                  report.btnClose.PerformClick()
+                  Assert.True(main.Visible)
+              End Sub)
+
+        Dim expected As String() = {"7za", "Signature Updates", "Asquared", "ClamWin", "Trend Micro", "Spybot S&D", "CCleaner", "Registry Export"}
+        Dim at As Integer = 0
+        For Each shown As String In steps
+            If at < expected.Length AndAlso shown = expected(at) Then at += 1
+        Next
+        Assert.True(at = expected.Length, "Steps shown: " & String.Join(", ", steps))
+
+        Dim xml As String = File.ReadAllText(Directory.GetFiles(AppData & "/Logs", "*.xml").Single())
+        Assert.Contains("<ScannerName>Trend Micro</ScannerName>", xml)
+        Dim logs As String = RunLogs()
+        Assert.Equal({"asquared.log", "clamwin.log", "spybot.log", "trendmicro.log"}, Directory.GetFiles(logs).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+        Assert.Contains("Infected: " & Program.Eicar, File.ReadAllText(logs & "/asquared.log"))
+        Assert.Equal(Not removeInfections, File.Exists(Program.Eicar))
+        Assert.Equal(removeInfections, File.ReadAllText(logs & "/asquared.log").Contains("Deleted: " & Program.Eicar))
+        Assert.Contains("""Marker""=""removals " & removeInfections & """", File.ReadAllText(Directory.GetFiles(AppData & "/Registry", "*.reg").Single()))
+        Assert.Empty(Directory.GetFileSystemEntries(Program.RunFolder & "/Temp"))
+    End Sub
+
+    <Theory>
+    <InlineData(True, "tagged.sig", "tagged.ide")>
+    <InlineData(False, "SIGNATURES/a2cmd.sig", "sophos.ide")>
+    Sub CustomRunUsesTheChosenSignatures(ByVal tagged As Boolean, ByVal asquaredSignature As String, ByVal sophosSignature As String)
+        Program.Prepare("Asquared", "Sophos")
+        Stubs.Run.MakeZip("/AVERT_Signatures/Asquared/signatures.zip", {"tagged.sig"})
+        Stubs.Run.MakeZip("/AVERT_Signatures/Sophos/signatures.zip", {"tagged.ide"})
+        File.WriteAllText("/AVERT_Device.tag", "")
+        Try
+            RunUI(Sub()
+                      Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
+                      main.Show()
+                      main.bxScans.SelectedIndex = 3
+                      main.btnScan.PerformClick()
+                      Assert.Equal(2, main.AvertWizard.SelectedIndex)
+                      Assert.Equal("/", main.txtTaggedDrive.Text)
+                      main.lvwApps.Items(4).Checked = True
+                      main.btnThoroughSophos.Checked = True
+                      ' Tagged-drive signatures stay disabled in the Free edition; the test sets them behind that gate.
+                      Assert.False(main.chkTagDrive.Enabled)
+                      If tagged Then main.chkTagDrive.Checked = True
+                      Assert.Equal(tagged, main.bxTaggedDrive.Enabled)
+                      RunAutomation(main, main.btnScan2)
+                      OpenForm(Of AVERT.frmReport)().Close()
+                  End Sub)
+        Finally
+            File.Delete("/AVERT_Device.tag")
+            Directory.Delete("/AVERT_Signatures", True)
+        End Try
+        Dim logs As String = RunLogs()
+        Assert.Contains("Loaded: " & asquaredSignature, File.ReadAllText(logs & "/asquared.log"))
+        Dim sophosLog As String = File.ReadAllText(logs & "/sophos.log")
+        Assert.Contains("Loaded: " & sophosSignature, sophosLog)
+        Assert.Contains(" -all -sc -rec -remove ", sophosLog)
+    End Sub
+
+    <Fact>
+    Sub StartWarnsWithoutTaskOrTaggedDrive()
+        Program.Prepare()
+        RunUI(Sub()
+                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
+                  main.Show()
+                  Dim boxes As New Boxes(Function(text) DialogResult.OK)
+                  main.chkScans.Checked = False
+                  main.chkTemps.Checked = False
+                  main.chkRegistry.Checked = False
+                  main.btnScan.PerformClick()
+                  main.chkScans.Checked = True
+                  main.bxScans.SelectedIndex = 3
+                  main.btnScan.PerformClick()
+                  main.chkTagDrive.Checked = True
+                  main.btnScan2.PerformClick()
+                  Assert.Equal({"Please select a task to begin.", "You can't choose ""Tag Drive"" and not tag a drive silly!"}, boxes.Texts)
+                  Assert.Null(OpenForm(Of AVERT.frmAutomation)())
+              End Sub)
+    End Sub
+
+End Class
