@@ -283,6 +283,20 @@ Partial Public Class frmMain
 
 #End Region
 
+#Region "Reports"
+    Private Sub bxReports_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bxReports.SelectedIndexChanged
+        Dim report As New ralvelinreport
+        report.readReport(bxReports.Text, lblStartDateTime, lblEndDateTime, lblAutomationTime, lvwScanners, rtbSettings)
+        ducklogs.gatherLogs(lvwLogs, bxReports)
+    End Sub
+
+    Private Sub lvwLogs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvwLogs.SelectedIndexChanged
+        If lvwLogs.SelectedItems.Count <> 0 Then
+            rtbLogs.Text = File.ReadAllText(lvwLogs.SelectedItems(0).Tag.ToString)
+        End If
+    End Sub
+#End Region
+
 #Region "Checked and unchecked events"
     Private Sub chkScans_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkScans.CheckedChanged
         Select Case chkScans.Checked

@@ -52,6 +52,16 @@ Module UI
         timer.Start()
     End Sub
 
+    ''' <summary>Clicks a control as the user does, raising its Click event.</summary>
+    Sub ClickOn(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Follows a link label's link, raising its LinkClicked event.</summary>
+    Sub ClickLink(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
     ''' <summary>The open form of the given type, or Nothing.</summary>
     Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
