@@ -419,7 +419,117 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "Tools navigation"
+    Private Sub lblFixes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblFixes.Click, pnFixes.Click
+        showTool(0, lblFixes)
+    End Sub
+
+    Private Sub lblART_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblART.Click, pnART.Click
+        showTool(1, lblART)
+        lvwReg.Items.Clear()
+        Dim directory As New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT\Registry")
+        If directory.Exists = True Then
+            For Each file As IO.FileInfo In directory.GetFiles
+                Dim item As New ListViewItem(file.Name, 0)
+                item.Tag = file.FullName
+                lvwReg.Items.Add(item)
+            Next
+        End If
+    End Sub
+
+    Private Sub lblStartup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblStartup.Click, pnStartup.Click
+        showTool(2, lblStartup)
+        StartUpLoad = New ralvelin_startup
+        StartUpLoad.Init(lvwStartupItems, imgStartup)
+        StartUpLoad.Load()
+    End Sub
+
+    Private Sub lblASU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblASU.Click, pnASU.Click
+        showTool(3, lblASU)
+    End Sub
+
+    ''' <summary>Shows a page of the Tools wizard; its label turns bold and the other three regular.</summary>
+    Private Sub showTool(ByVal page As Integer, ByVal chosen As Label)
+        AvertWizard1.SelectedIndex = page
+        For Each toolLabel As Label In New Label() {lblFixes, lblART, lblStartup, lblASU}
+            toolLabel.Font = New System.Drawing.Font(toolLabel.Font, CType(IIf(toolLabel Is chosen, FontStyle.Bold, FontStyle.Regular), FontStyle))
+        Next
+    End Sub
+#End Region
+
+#Region "Fixes"
+    Private Sub lblFix_SysTools_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lblFix_SysTools.LinkClicked
+        Dim tools As New ralvelintools
+        tools.fixSystemTools()
+    End Sub
+
+    Private Sub lblFix_WinHosts_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lblFix_WinHosts.LinkClicked
+        Dim tools As New ralvelintools
+        tools.resetWinHosts()
+    End Sub
+
+    Private Sub lblFix_Proxy_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lblFix_Proxy.LinkClicked
+        Dim tools As New ralvelintools
+        tools.proxyReset()
+    End Sub
+#End Region
+
+#Region "Startup"
+    Private Sub btnCommit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCommit.Click
+        StartUpLoad.Apply()
+        StartUpLoad.Load()
+    End Sub
+#End Region
+
+#Region "ASU"
+    Private Sub btnBrowseDirASU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseDirASU.Click
+        If fbd.ShowDialog() = DialogResult.OK Then
+            txtUpdateDirASU.Text = fbd.SelectedPath
+        End If
+    End Sub
+
+    Private Sub lblTagDriveASU_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lblTagDriveASU.LinkClicked
+        frmTagDrive.ShowDialog()
+    End Sub
+
+    Private Sub btnDownloadSigsTagged_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownloadSigsTagged.Click
+        If chkTaggedDriveASU.Checked = True Then
+            asu.downloadToDirectory = txtTaggedDriveASU.Text & txtTaggedDriveSubfolderASU.Text
+        Else
+            asu.downloadToDirectory = txtUpdateDirASU.Text
+        End If
+        lvwTasks.Items.Clear()
+        asu.downloadSignatures()
+    End Sub
+
+    ''' <summary>Both ASU events arrive on process threads, so they are handed to this form's thread.</summary>
+    Private Sub asu_ProcessStarted(ByVal sender As Object, ByVal e As MessageEventArgs) Handles asu.ProcessStarted
+        If Me.InvokeRequired Then
+            Me.Invoke(New EventHandler(Of MessageEventArgs)(AddressOf asu_ProcessStarted), sender, e)
+        Else
+            lvwTasks.Items.Add(e.Message)
+        End If
+    End Sub
+
+    Private Sub asu_AllProcessesCompleted(ByVal sender As Object, ByVal e As EventArgs) Handles asu.AllProcessesCompleted
+        If Me.InvokeRequired Then
+            Me.Invoke(New EventHandler(AddressOf asu_AllProcessesCompleted), sender, e)
+        Else
+            MessageBox.Show("The signature downloads are done.", "ASU", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+#End Region
+
 #Region "ART"
+    Private Sub lblDelete_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lblDelete.LinkClicked
+        If MessageBox.Show("Are you sure you want to delete all registry backups?", "ART", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
+            For Each item As ListViewItem In lvwReg.Items
+                IO.File.Delete(item.Tag.ToString)
+            Next
+            lvwReg.Items.Clear()
+        End If
+    End Sub
+
     Private Sub updateUI()
         If Me.InvokeRequired Then
             Dim d As New MethodInvoker(AddressOf updateUI)

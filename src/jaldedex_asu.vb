@@ -184,7 +184,7 @@ Public Class jaldedex_asu
         End If
 
         If PandaInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 --user=YOUR_PANDA_USER --password=YOUR_PANDA_PASSWORD -O """ + downloadToDirectory + "\Panda\panda_signatures.zip"" ""http://acs.pandasoftware.com/member/pavsig/pav.zip"))
+            processNames.Enqueue(downloadSigsFromURL("t 50 --user=YOUR_PANDA_USER --password=YOUR_PANDA_PASSWORD -O """ + downloadToDirectory + "\Panda\panda_signatures.zip"" ""http://acs.pandasoftware.com/member/pavsig/pav.zip"""))
         End If
 
         If AsquaredInstalled = True Then
@@ -200,11 +200,11 @@ Public Class jaldedex_asu
         End If
 
         If SophosInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Sophos\sophos_signatures.zip"" ""http://www.sophos.com/downloads/ide/458_ides.zip"))
+            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Sophos\sophos_signatures.zip"" ""http://www.sophos.com/downloads/ide/458_ides.zip"""))
         End If
 
         If VIPREInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\VIPRE\vipre.zip"" ""http://live.sunbeltsoftware.com/Download/"))
+            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\VIPRE\vipre.zip"" ""http://live.sunbeltsoftware.com/Download/"""))
             processNames.Enqueue(unZipIt("x  -y """ + downloadToDirectory + "\VIPRE\*.zip"" -o""" + downloadToDirectory + "\VIPRE"""))
             processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\VIPRE\vipre_signatures.zip"" """ + downloadToDirectory + "\VIPRE\Definitions\"""))
         End If
@@ -224,7 +224,7 @@ Public Class jaldedex_asu
         End If
 
         If AviraInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Avira\avira_signatures.zip"" ""http://dl.antivir.de/down/vdf/ivdf_fusebundle_nt_en.zip"))
+            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Avira\avira_signatures.zip"" ""http://dl.antivir.de/down/vdf/ivdf_fusebundle_nt_en.zip"""))
         End If
 
         If SpybotInstalled = True Then

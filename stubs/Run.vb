@@ -97,7 +97,10 @@ Public Module Run
     Function Start(ByVal avertExe As String) As Integer
         Dim runFolder As String = Path.Combine(Path.GetTempPath(), "avert-run")
         If Directory.Exists(runFolder) Then Directory.Delete(runFolder, True)
-        LayOutProgram(Path.GetDirectoryName(Path.GetFullPath(avertExe)), {"Asquared", "ClamWin", "TrendMicro", "SpybotSD"})
+        Dim programFolder As String = Path.GetDirectoryName(Path.GetFullPath(avertExe))
+        LayOutProgram(programFolder, {"Asquared", "ClamWin", "TrendMicro", "SpybotSD"})
+        ' Beside the program, where CreateObject finds the WScript.Shell stand-in.
+        File.Copy(AppDomain.CurrentDomain.BaseDirectory & "/Stubs.exe", programFolder & "/Stubs.exe", True)
         FillServer(runFolder & "/www")
         PlantSystemDrive(runFolder)
         SetEnvironment(runFolder)

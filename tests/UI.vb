@@ -85,6 +85,7 @@ Module UI
     Class Boxes
         Public ReadOnly Texts As New List(Of String)
         Private ReadOnly answer As Func(Of String, DialogResult?)
+        Private ReadOnly answered As New HashSet(Of Form)
 
         Sub New(ByVal answer As Func(Of String, DialogResult?))
             Me.answer = answer
@@ -96,10 +97,13 @@ Module UI
             If box Is Nothing Then Return False
             Dim text As String = MessageBoxText()
             Dim result As DialogResult? = answer(text)
-            If result.HasValue Then
+            If result.HasValue AndAlso answered.Add(box) Then
                 Texts.Add(text)
-                box.DialogResult = result.Value
-                box.Close()
+                ' The box may belong to another thread, so it is closed on its own.
+                box.BeginInvoke(New MethodInvoker(Sub()
+                                                      box.DialogResult = result.Value
+                                                      box.Close()
+                                                  End Sub))
             End If
             Return False
         End Function
