@@ -1330,6 +1330,26 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub lblMoreInfo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblMoreInfo.LinkClicked
+
+        frmMoreInfo.ShowDialog()
+
+    End Sub
+
+    Private Sub picHelp_Click(sender As Object, e As EventArgs) Handles picHelp.Click
+
+        ' The help window the program holds is the More Information window.
+        frmMoreInfo.ShowDialog()
+
+    End Sub
+
+    Private Sub lblUpdate_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblUpdate.LinkClicked
+
+        ' Opens the product's site, as picHome does; it unlocks nothing here.
+        System.Diagnostics.Process.Start("http://www.scanner-suite.example")
+
+    End Sub
+
     Private Sub picAbout_Click(sender As Object, e As EventArgs) Handles picAbout.Click
 
         ' Shown modally like the tag-drive dialog.

@@ -80,7 +80,11 @@ Public Module Run
         Using p As Process = Process.Start(New ProcessStartInfo(nginx, args) With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
-        If stopIt Then File.Delete(runFolder & "/nginx.pid")
+        ' nginx removes its pid file once it has stopped.
+        Dim until As Date = Now.AddSeconds(10)
+        While stopIt AndAlso File.Exists(runFolder & "/nginx.pid") AndAlso Now < until
+            Threading.Thread.Sleep(50)
+        End While
     End Sub
 
     ''' <summary>The system drive: an EICAR test file among clean ones. TEMP gets an old file.</summary>

@@ -2,7 +2,8 @@
 ''' Stand-ins for the Windows programs AVERT starts by name that this machine lacks: the scanners
 ''' (A2cmd, clamscan, sysclean, VIPRERescueScanner, sav32cli, pavcl, scancl, vba32w, vbscan,
 ''' vbscan_x64, SpybotSD, avgscanx, avgscana, MpCmdRun), the signature updaters (a2cmd /u,
-''' freshclam, update.bat), CCleaner (ccleaner, ccleaner64) and regedit.exe. The links in
+''' freshclam, update.bat), CCleaner (ccleaner, ccleaner64), regedit.exe and the browser
+''' (xdg-open, which records the address it was asked to open). The links in
 ''' stubs/path run this program with their own name first. "run" starts AVERT here (see Run.vb).
 ''' </summary>
 Module StandIns
@@ -40,6 +41,11 @@ Module StandIns
             Case "ccleaner", "ccleaner64"
                 Dim temp As String = Environment.GetEnvironmentVariable("TEMP")
                 If rest.Contains("/AUTO") And Not String.IsNullOrEmpty(temp) Then EmptyFolder(temp)
+            Case "xdg-open"
+                ' The browser: records the address it was asked to open.
+                Dim opened As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/browser"
+                Directory.CreateDirectory(opened)
+                File.AppendAllText(opened & "/opened.txt", rest(0) & vbLf)
             Case "regedit.exe"
                 Return Regedit.Run(rest)
             Case "run"

@@ -7,9 +7,12 @@ Imports System.Threading
 Module UI
     Public ReadOnly AppData As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/AVERT"
 
+    <ThreadStatic> Private timers As List(Of System.Windows.Forms.Timer)
+
     Sub RunUI(ByVal body As Action, Optional ByVal timeoutSeconds As Integer = 180)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
+                                timers = New List(Of System.Windows.Forms.Timer)
                                 Try
                                     body()
                                 Catch ex As ThreadAbortException
@@ -17,7 +20,15 @@ Module UI
                                 Catch ex As Exception
                                     failure = ex
                                 Finally
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    ' Forms and timers left to the finalizer crash Mono when the tests end.
+                                    For Each timer As System.Windows.Forms.Timer In timers
+                                        timer.Dispose()
+                                    Next
+                                    timers.Clear()
+                                    Dim defaults As Object = AVERT.My.MyProject.Forms
+                                    Dim forms As IEnumerable(Of Form) = defaults.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).
+                                        Select(Function(f) TryCast(f.GetValue(defaults), Form))
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Concat(forms).Where(Function(x) x IsNot Nothing).ToList()
                                         f.Dispose()
                                     Next
                                 End Try
@@ -46,6 +57,7 @@ Module UI
     ''' </summary>
     Sub Whenever(ByVal act As Func(Of Boolean))
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        timers.Add(timer)
         AddHandler timer.Tick, Sub()
                                    If act() Then timer.Stop()
                                End Sub
