@@ -97,10 +97,18 @@ Public Module Run
         File.WriteAllText(runFolder & "/Temp/old.tmp", "left over")
     End Sub
 
+    ''' <summary>Stops a server left running on the run folder and deletes the folder.</summary>
+    Public Sub EmptyRunFolder(ByVal runFolder As String)
+        If Directory.Exists(runFolder) Then
+            Server(runFolder, True)
+            Directory.Delete(runFolder, True)
+        End If
+    End Sub
+
     ''' <summary>Starts AVERT as a user has it here and waits until it ends.</summary>
     Function Start(ByVal avertExe As String) As Integer
         Dim runFolder As String = Path.Combine(Path.GetTempPath(), "avert-run")
-        If Directory.Exists(runFolder) Then Directory.Delete(runFolder, True)
+        EmptyRunFolder(runFolder)
         Dim programFolder As String = Path.GetDirectoryName(Path.GetFullPath(avertExe))
         LayOutProgram(programFolder, {"Asquared", "ClamWin", "TrendMicro", "SpybotSD"})
         ' Beside the program, where CreateObject finds the WScript.Shell stand-in.

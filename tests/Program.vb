@@ -15,10 +15,7 @@ Public Class Program
         GetType(AVERT.modVariables).GetFields(BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).ToDictionary(Function(f) f, Function(f) f.GetValue(Nothing))
 
     Sub New()
-        If Directory.Exists(RunFolder) Then
-            Run.Server(RunFolder, True)
-            Directory.Delete(RunFolder, True)
-        End If
+        Run.EmptyRunFolder(RunFolder)
         Run.SetEnvironment(RunFolder)
         Run.FillServer(RunFolder & "/www")
         Run.Server(RunFolder)
