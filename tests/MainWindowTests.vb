@@ -106,7 +106,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub MoreInformationAndHelpOpenTheHelpWindow()
+    Sub MoreInformationAndHelpOpenTheHelpWindows()
         Program.Prepare()
         RunUI(Sub()
                   Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
@@ -122,6 +122,16 @@ Public Class MainWindowTests
                   ClickLink(main.lblMoreInfo)
                   ClickOn(main.picHelp)
                   Assert.Equal(2, shown)
+                  Dim configHelp As String = Nothing
+                  Whenever(Function()
+                               Dim help As AVERT.frmHelpConfig = OpenForm(Of AVERT.frmHelpConfig)()
+                               If help Is Nothing OrElse Not help.Visible Then Return False
+                               configHelp = help.lblHeading.Text
+                               help.btnOK.PerformClick()
+                               Return True
+                           End Function)
+                  ClickOn(main.picHelpConfig)
+                  Assert.Equal("Scan configuration templates", configHelp)
               End Sub)
     End Sub
 
