@@ -13,6 +13,7 @@ Public Class jaldedex
 
     Private avertDirectory As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT"
     Private logDirectory As String = String.Empty
+    Private reports As New ralvelinreport
 
     ''' <summary>
     ''' The folders automation and reports write into. Each scanner's folder is made before any
@@ -54,7 +55,7 @@ Public Class jaldedex
 #Region "Automation"
     Public Sub Automate()
         Dim scanDrive As String = Environment.GetEnvironmentVariable("SystemDrive") & "\"
-        logDirectory = avertDirectory & "\Logs\IndividualLogs\" & New ralvelinreport().replaceCharacters_logs(StartDateTime) & "\"
+        logDirectory = avertDirectory & "\Logs\IndividualLogs\" & reports.replaceCharacters_logs(StartDateTime) & "\"
 
         If RunScans = True Then
             unzipScanners()
@@ -78,7 +79,7 @@ Public Class jaldedex
         End If
 
         If RegistryCheck = True Then
-            processNames.Enqueue(program("regedit.exe", avertDirectory & "\Registry", "/e " & quoted(avertDirectory & "\Registry\" & New ralvelinreport().replaceCharacters_logs(DateTime.Now.ToString) & ".reg")))
+            processNames.Enqueue(program("regedit.exe", avertDirectory & "\Registry", "/e " & quoted(avertDirectory & "\Registry\" & reports.replaceCharacters_logs(DateTime.Now.ToString) & ".reg")))
         End If
 
         RunNextProcess()
