@@ -36,8 +36,7 @@ Public Class AutomationTests
         End Using
         Dim steps As List(Of String) = Nothing
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   main.chkRemoveInfections.Checked = removeInfections
                   main.bxScans.SelectedIndex = 1
                   steps = RunAutomation(main, main.btnScan)
@@ -76,8 +75,7 @@ Public Class AutomationTests
         File.WriteAllText("/AVERT_Device.tag", "")
         Try
             RunUI(Sub()
-                      Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                      main.Show()
+                      Dim main As AVERT.frmMain = ShowMain()
                       main.bxScans.SelectedIndex = 3
                       main.btnScan.PerformClick()
                       Assert.Equal(2, main.AvertWizard.SelectedIndex)
@@ -106,8 +104,7 @@ Public Class AutomationTests
     Sub StartWarnsWithoutTaskOrTaggedDrive()
         Program.Prepare()
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   Dim boxes As New Boxes(Function(text) DialogResult.OK)
                   main.chkScans.Checked = False
                   main.chkTemps.Checked = False

@@ -15,8 +15,7 @@ Public Class MainWindowTests
         If Not serverAnswers Then Stubs.Run.Server(Program.RunFolder, True)
         Try
             RunUI(Sub()
-                      Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                      main.Show()
+                      Dim main As AVERT.frmMain = ShowMain()
                       Dim boxes As New Boxes(Function(text) DialogResult.No)
                       ClickOn(main.picUpdate)
                       Assert.StartsWith(message, boxes.Texts.Single())
@@ -33,8 +32,7 @@ Public Class MainWindowTests
     Sub SettingsDownloadScannersUntilTheRestart()
         Program.Prepare()
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   Dim helpShown As Boolean = False
                   Whenever(Function()
                                Dim help As AVERT.frmHelpAvira = OpenForm(Of AVERT.frmHelpAvira)()
@@ -65,8 +63,7 @@ Public Class MainWindowTests
         Assert.False(File.Exists(Application.StartupPath & "/Scanners/Sophos/SAV32CLI.zip"))
 
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   Assert.Equal({2, 3, 4, 5, 6, 7, 8}, Enumerable.Range(0, 10).Where(Function(i) main.lvwApps.Items(i).BackColor = Color.Red))
                   Dim settings As AVERT.frmSettings = AVERT.My.MyProject.Forms.frmSettings
                   settings.Show()
@@ -80,8 +77,7 @@ Public Class MainWindowTests
         Program.Prepare()
         File.Delete("/AVERT_Device.tag")
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   Dim boxes As New Boxes(Function(text) DialogResult.OK)
                   For Each tag As Boolean In {True, False}
                       Whenever(Function()
@@ -109,8 +105,7 @@ Public Class MainWindowTests
     Sub MoreInformationAndHelpOpenTheHelpWindows()
         Program.Prepare()
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   Dim shown As Integer = 0
                   Whenever(Function()
                                Dim info As AVERT.frmMoreInfo = OpenForm(Of AVERT.frmMoreInfo)()

@@ -27,8 +27,7 @@ Public Class ReportsTests
         Directory.CreateDirectory(AppData & "/Logs/IndividualLogs/12-01-2026_09.00.00")
         File.WriteAllText(AppData & "/Logs/IndividualLogs/12-01-2026_09.00.00/asquared.log", "A2cmd scan of C:\")
         RunUI(Sub()
-                  Dim main As frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   SaveReport("12/01/2026 09:00:00", "12/01/2026 10:00:00", "01 Hours 00 Minutes 00 Seconds", True)
                   SaveReport("12/02/2026 21:30:00", "12/02/2026 23:45:00", "02 Hours 15 Minutes 00 Seconds", False)
                   ClickOn(main.lblReports)

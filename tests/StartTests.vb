@@ -8,8 +8,7 @@ Public Class StartTests
         Program.Prepare("Asquared", "SpybotSD")
 
         RunUI(Sub()
-                  Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-                  main.Show()
+                  Dim main As AVERT.frmMain = ShowMain()
                   Assert.EndsWith("v2.2 (Free)", main.Text)
                   Dim red As Integer() = Enumerable.Range(0, 10).Where(Function(i) main.lvwApps.Items(i).BackColor = Color.Red).ToArray()
                   Assert.Equal({1, 2, 3, 4, 5, 6, 7, 8}, red)

@@ -5,8 +5,7 @@ Imports Microsoft.Win32
 Public Class ToolsTests
 
     Private Shared Function ShowTools() As AVERT.frmMain
-        Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
-        main.Show()
+        Dim main As AVERT.frmMain = ShowMain()
         ClickOn(main.lblTools)
         Return main
     End Function

@@ -42,6 +42,13 @@ Module UI
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>Shows the main window as the program does, through My.Forms.</summary>
+    Function ShowMain() As AVERT.frmMain
+        Dim main As AVERT.frmMain = AVERT.My.MyProject.Forms.frmMain
+        main.Show()
+        Return main
+    End Function
+
     ''' <summary>Pumps messages until done returns True.</summary>
     Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 120)
         Dim until As Date = Now.AddSeconds(seconds)
