@@ -39,8 +39,8 @@ Partial Class frmHelpConfig
         Me.lblHelp.Name = "lblHelp"
         Me.lblHelp.Size = New System.Drawing.Size(400, 150)
         Me.lblHelp.Text = "Heavy Scans: every fast portable scanner runs a thorough scan. Expect 10-18 hours." & vbCrLf & vbCrLf & _
-            "Balanced Scans: Asquared, ClamWin, Trend Micro and Spybot S&D run quick and blended scans. Expect 3-4 hours." & vbCrLf & vbCrLf & _
-            "Quick Scans: Asquared, ClamWin and Spybot S&D run minimal scans. Expect 0.5-1 hours." & vbCrLf & vbCrLf & _
+            "Balanced Scans: Asquared, ClamWin, Trend Micro and Spybot S&&D run quick and blended scans. Expect 3-4 hours." & vbCrLf & vbCrLf & _
+            "Quick Scans: Asquared, ClamWin and Spybot S&&D run minimal scans. Expect 0.5-1 hours." & vbCrLf & vbCrLf & _
             "Custom Scans: choose the scanners, their scan modes and where their signatures come from yourself on the next page."
         '
         'btnOK

@@ -120,4 +120,60 @@ Public Class AutomationTests
               End Sub)
     End Sub
 
+    <Fact>
+    Sub OsCleanupWizardResetsUserSettingsAndRemovesPolicies()
+        Program.Prepare()
+        Const policies As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\Explorer"
+        Using desktop As RegistryKey = Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
+            desktop.SetValue("SCRNSAVE.EXE", "C:\Windows\hijack.scr")
+        End Using
+        Using ie As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Internet Explorer\Main")
+            ie.SetValue("Start Page", "http://hijack.example/")
+            ie.SetValue("Search Page", "http://hijack.example/search")
+        End Using
+        Using explorer As RegistryKey = Registry.CurrentUser.CreateSubKey(policies)
+            explorer.SetValue("NoFolderOptions", 1, RegistryValueKind.DWord)
+        End Using
+        Using folders As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders")
+            folders.SetValue("Common Startup", Program.RunFolder)
+        End Using
+        RunUI(Sub()
+                  Dim main As AVERT.frmMain = ShowMain()
+                  main.chkScans.Checked = False
+                  main.chkTemps.Checked = False
+                  main.chkRegistry.Checked = False
+                  Assert.False(main.chkCleanup.Enabled)
+                  main.chkCleanup.Checked = True
+                  RunAutomation(main, main.btnScan)
+                  Dim report As AVERT.frmReport = OpenForm(Of AVERT.frmReport)()
+                  Assert.Equal("&Next", report.btnClose.Text)
+                  Assert.Contains("OS Cleanup:" & vbTab & "Utilized", report.rtbSettings.Text)
+
+                  report.btnClose.PerformClick()
+                  Assert.Equal(1, report.AvertWizardOS_Cleanup.SelectedIndex)
+                  Assert.Equal({"C:\Windows\hijack.scr", "http://hijack.example/", "http://hijack.example/search"},
+                               {report.txtScreensaver.Text, report.txtIEHomePage.Text, report.txtIESearchPage.Text})
+                  report.btnResetIEHomepage.PerformClick()
+                  report.btnRemoveScreensaver.PerformClick()
+
+                  ' Mono gives the personal Startup folder as an empty path, which stops loading and applying the startup items; the test then lists the policies as btnNextFromStartup goes on to do.
+                  Assert.IsAssignableFrom(Of ArgumentException)(Assert.ThrowsAny(Of Exception)(Sub() ClickOn(report.btnNextFromUserSettings)).InnerException)
+                  Assert.IsAssignableFrom(Of ArgumentException)(Assert.ThrowsAny(Of Exception)(Sub() ClickOn(report.btnNextFromStartup)).InnerException)
+                  Call New AVERT.jaldedex_oscleanup().EnumerateKeys(report.lvwGPO)
+                  report.AvertWizardOS_Cleanup.SelectedIndex = 3
+                  Dim row As ListViewItem = report.lvwGPO.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "NoFolderOptions")
+                  Assert.Equal("HKCU\" & policies, row.SubItems(2).Text)
+                  row.Checked = True
+                  ' The boxes of RunAutomation answer Yes to the question.
+                  report.btnRemoveGPO.PerformClick()
+                  Assert.DoesNotContain(row, report.lvwGPO.Items.Cast(Of ListViewItem))
+                  report.btnFinishFromGPO.PerformClick()
+                  Assert.True(main.Visible)
+              End Sub)
+        Assert.Equal("http://www.microsoft.com/isapi/redir.dll?prd=ie&pver=6&ar=msnhome", Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Main").GetValue("Start Page"))
+        Assert.Equal("", Registry.CurrentUser.OpenSubKey("Control Panel\Desktop").GetValue("SCRNSAVE.EXE"))
+        Assert.Null(Registry.CurrentUser.OpenSubKey(policies).GetValue("NoFolderOptions"))
+        Assert.Contains("OS Cleanup:", File.ReadAllText(Directory.GetFiles(AppData & "/Logs", "*.xml").Single()))
+    End Sub
+
 End Class
