@@ -140,7 +140,7 @@ Partial Public Class frmMain
                 IsCustomScansChosen = False
                 btnScan.Text = "&Start"
                 btnScan.Image = My.Resources.start
-                AVGCheck = True
+                AVGCheck = False
 
             Case 1
                 'check the scanners
@@ -220,6 +220,7 @@ Partial Public Class frmMain
 
                 lvwAppsInstalled.Items(0).Checked = False
                 btnThoroughAVG.Checked = False
+                AVGCheck = False
                 lvwAppsInstalled.Items(1).Checked = False
                 MSSECheck = False
 
@@ -376,9 +377,14 @@ Partial Public Class frmMain
         End If
 
         'Read the text file from our server
-        Using Client As New WebClient
-            Client.DownloadFile("Http://updates.example/Update/2_2/free/update.txt", Application.StartupPath & "\update.txt")
-        End Using
+        Try
+            Using Client As New WebClient
+                Client.DownloadFile("Http://updates.example/Update/2_2/free/update.txt", Application.StartupPath & "\update.txt")
+            End Using
+        Catch ex As Exception
+            MessageBox.Show("The update information could not be downloaded. Please try again later." & Environment.NewLine & Environment.NewLine & ex.Message, "AVERT Update Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
 
         'Store the value of it in the variable
         Using ReadFile As New StreamReader(Application.StartupPath & "\update.txt")

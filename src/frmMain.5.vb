@@ -2,9 +2,9 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shared by both lists. Selecting a row ticks it and shows that scanner's options panel. The
-    ''' blocks below run in order, so if rows are selected in both lists, the last matching block
-    ''' decides which panel stays visible.
+    ''' Shared by both lists. Selecting a row ticks it and shows that scanner's options panel. Each
+    ''' list keeps its selection while a row of the other is picked, so the blocks after the
+    ''' installed-list blocks, and those blocks themselves, run only for the list that raised this.
     ''' </summary>
     Private Sub lvwApps_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lvwApps.SelectedIndexChanged, lvwAppsInstalled.SelectedIndexChanged
 
@@ -314,15 +314,15 @@ Partial Public Class frmMain
 
             If btnThoroughVirusBuster.Checked = True Then
 
-                scan_mode("Virus Buster", "Thorough")
+                scan_mode("VirusBuster", "Thorough")
 
             ElseIf btnBlendedVirusBuster.Checked = True Then
 
-                scan_mode("Virus Buster", "Blended")
+                scan_mode("VirusBuster", "Blended")
 
             ElseIf btnMinVirusBuster.Checked = True Then
 
-                scan_mode("Virus Buster", "Minimal")
+                scan_mode("VirusBuster", "Minimal")
 
             End If
 
@@ -342,7 +342,7 @@ Partial Public Class frmMain
         End If
 
         ' Setting AVG's options
-        If lvwAppsInstalled.Items(0).Selected = True Then
+        If lvwAppsInstalled.Items(0).Selected = True AndAlso sender Is lvwAppsInstalled Then
 
             ' These rows live in lvwAppsInstalled, which needs at least two items. The mode is
             ' written there through scan_mode_installed, not scan_mode.
@@ -378,7 +378,7 @@ Partial Public Class frmMain
         End If
 
         ' Setting MSSE's options
-        If lvwAppsInstalled.Items(1).Selected = True Then
+        If lvwAppsInstalled.Items(1).Selected = True AndAlso sender Is lvwAppsInstalled Then
 
             ' MSSE offers only Thorough and Minimal, so only those two buttons are read.
             bxMSSE.Visible = True
@@ -409,14 +409,14 @@ Partial Public Class frmMain
         End If
 
         ' Setting up Spybot's options
-        If lvwApps.Items(9).Selected = True Then
+        If lvwApps.Items(9).Selected = True AndAlso sender Is lvwApps Then
 
             ' Blended is cleared before the panel is shown, so only Thorough or Minimal can decide
             ' the mode written below.
             btnBlendedSpybot.Checked = False
 
-            ' This block comes after both installed-list blocks, so its hides win when rows in
-            ' both lists are selected.
+            ' This block comes after both installed-list blocks, so it runs only when Spybot's own
+            ' list raised this; else its hides would win over a row picked in the installed list.
             bxSpybot.Visible = True
 
             If btnThoroughSpybot.Checked = True Then

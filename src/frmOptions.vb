@@ -146,9 +146,10 @@ Public Class frmOptions
             bxAVG.Visible = False
         End If
 
-        ' AVG is tested last, so if rows are selected in both lists at once, its box is the one
-        ' left showing. Both lists keep their selection because HideSelection is False.
-        AVGScanner = lvwAppsInstalled.Items(0).Selected
+        ' AVG is tested last, so when AVG itself is picked its box is the one left showing. Both
+        ' lists keep their selection because HideSelection is False, so AVG's row stays selected
+        ' while a portable row is picked: its box is shown only when the installed list raised this.
+        AVGScanner = lvwAppsInstalled.Items(0).Selected AndAlso sender Is lvwAppsInstalled
         If AVGScanner Then
             bxAVG.Visible = True
             boxPanda.Visible = False

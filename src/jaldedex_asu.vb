@@ -156,15 +156,18 @@ Public Class jaldedex_asu
         Else
             Dim processName As Process = processNames.Dequeue()
 
+            RaiseEvent ProcessStarted(Me, New MessageEventArgs(processName.StartInfo.Arguments))
+            processName.EnableRaisingEvents = True
+            AddHandler processName.Exited, AddressOf HandleProcessExited
             Try
                 processName.Start()
             Catch ex As Exception
-
+                ' A program that cannot start raises no Exited: its error is listed and the queue goes on.
+                RemoveHandler processName.Exited, AddressOf HandleProcessExited
+                RaiseEvent ProcessStarted(Me, New MessageEventArgs(processName.StartInfo.FileName + ": " + ex.Message))
+                processName.Dispose()
+                RunNextProcess()
             End Try
-            processName.EnableRaisingEvents = True
-
-            AddHandler processName.Exited, AddressOf HandleProcessExited
-            RaiseEvent ProcessStarted(Me, New MessageEventArgs(processName.StartInfo.Arguments))
         End If
     End Sub
 
@@ -180,7 +183,7 @@ Public Class jaldedex_asu
     Private Sub executeTasks()
         If TrendMicroInstalled = True Then
             Me.downloadFile()
-            processNames.Enqueue(Me.wc_exited(Me, Nothing))
+            If IO.File.Exists(downloadToDirectory + "\TrendMicro\opr.ini") Then processNames.Enqueue(Me.wc_exited(Me, Nothing))
         End If
 
         If PandaInstalled = True Then
@@ -228,7 +231,8 @@ Public Class jaldedex_asu
         End If
 
         If SpybotInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("-t 50 -O """ + Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\SpybotSD\spybotsd_sigs.exe"" ""http://www.spybotupdates.biz/updates/files/spybotsd_includes.exe"""))
+            processNames.Enqueue(downloadSigsFromURL("-t 50 -O """ + downloadToDirectory + "\SpybotSD\spybotsd_sigs.exe"" ""http://www.spybotupdates.biz/updates/files/spybotsd_includes.exe"""))
+            processNames.Enqueue(unZipIt("x  -y """ + downloadToDirectory + "\SpybotSD\spybotsd_sigs.exe"" -o""" + downloadToDirectory + "\SpybotSD"""))
             processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\SpybotSD\spybotsd_signatures.zip"" """ + downloadToDirectory + "\SpybotSD\Includes\"""))
         End If
     End Sub

@@ -35,7 +35,9 @@ Public Class jaldedex_logs
         For Each files As String In IO.Directory.GetFiles(vipreLogFindStr)
             If files.Contains(".csv") Then
                 Dim info As New IO.FileInfo(files)
-                IO.File.Move(info.FullName, Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\Logs\IndividualLogs\" + replaceCharacters(StartDateTime) + "\vipre.log")
+                ' Every csv is added to the one vipre.log, so a second one does not meet an existing file.
+                IO.File.AppendAllText(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\Logs\IndividualLogs\" + replaceCharacters(StartDateTime) + "\vipre.log", IO.File.ReadAllText(info.FullName))
+                IO.File.Delete(info.FullName)
             End If
         Next
     End Sub

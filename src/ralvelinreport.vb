@@ -7,41 +7,44 @@ Imports System.Security.AccessControl
 Public Class ralvelinreport
     Public Sub createReport(ByVal StartTime As String, ByVal EndTime As String, ByVal AutomationTime As String, ByVal strSettings As String, ByVal lvwScanners As ListView)
         Dim report As New XmlTextWriter(Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\AVERT\Logs\ " & replaceCharacters(StartTime) & ".xml", System.Text.Encoding.UTF8)
-        report.WriteStartDocument(True)
-        report.Formatting = Formatting.Indented
-        report.Indentation = 2
+        Try
+            report.WriteStartDocument(True)
+            report.Formatting = Formatting.Indented
+            report.Indentation = 2
 
-        'Comments:
-        report.WriteComment("Comments: PLEASE do not edit this document. Editing it could screw up AVERT's ability to read it.")
+            'Comments:
+            report.WriteComment("Comments: PLEASE do not edit this document. Editing it could screw up AVERT's ability to read it.")
 
-        report.WriteStartElement("Report") 'start of report
+            report.WriteStartElement("Report") 'start of report
 
 
-        'SUMMARY Node AREA
+            'SUMMARY Node AREA
 
-        report.WriteStartElement("Summary")
-        createSummaryNode(StartTime, EndTime, AutomationTime, report)
-        'close summary node
-        report.WriteEndElement()
+            report.WriteStartElement("Summary")
+            createSummaryNode(StartTime, EndTime, AutomationTime, report)
+            'close summary node
+            report.WriteEndElement()
 
-        'MALWARE Node AREA
-        report.WriteStartElement("Malware")
-        For Each item As ListViewItem In lvwScanners.Items
-            createScannerNode(item.Text, item.SubItems(1).Text, report)
-        Next
-        'close malware node
-        report.WriteEndElement()
+            'MALWARE Node AREA
+            report.WriteStartElement("Malware")
+            For Each item As ListViewItem In lvwScanners.Items
+                createScannerNode(item.Text, item.SubItems(1).Text, report)
+            Next
+            'close malware node
+            report.WriteEndElement()
 
-        'SETTINGS NODE AREA
-        report.WriteStartElement("Settings")
-        createSettingsNode(strSettings, report)
-        'close settings node
-        report.WriteEndElement()
+            'SETTINGS NODE AREA
+            report.WriteStartElement("Settings")
+            createSettingsNode(strSettings, report)
+            'close settings node
+            report.WriteEndElement()
 
-        'Closing the report
-        report.WriteEndElement() '-Close the report element
-        report.WriteEndDocument()
-        report.Close()
+            'Closing the report
+            report.WriteEndElement() '-Close the report element
+            report.WriteEndDocument()
+        Finally
+            report.Close()
+        End Try
     End Sub
     Public Sub readReport(ByVal fName As String, ByVal lblStart As Label, ByVal lblEndTime As Label, ByVal lblAutomationTime As Label, ByVal lvwScanners As ListView, ByVal rtb As RichTextBox)
         Dim Report As XmlDocument

@@ -69,7 +69,10 @@ Public Class AutomationTests
     <InlineData(True, "tagged.sig", "tagged.ide")>
     <InlineData(False, "SIGNATURES/a2cmd.sig", "sophos.ide")>
     Sub CustomRunUsesTheChosenSignatures(ByVal tagged As Boolean, ByVal asquaredSignature As String, ByVal sophosSignature As String)
-        Program.Prepare("Asquared", "Sophos")
+        Program.Prepare("Asquared", "Sophos", "VIPRE")
+        ' VIPRE's folder already holds a log: both end in vipre.log.
+        Directory.CreateDirectory(AppData & "/VIPRE")
+        File.WriteAllText(AppData & "/VIPRE/VIPRE_earlier.csv", "Earlier VIPRE log" & vbLf)
         Stubs.Run.MakeZip("/AVERT_Signatures/Asquared/signatures.zip", {"tagged.sig"})
         Stubs.Run.MakeZip("/AVERT_Signatures/Sophos/signatures.zip", {"tagged.ide"})
         File.WriteAllText("/AVERT_Device.tag", "")
@@ -80,6 +83,7 @@ Public Class AutomationTests
                       main.btnScan.PerformClick()
                       Assert.Equal(2, main.AvertWizard.SelectedIndex)
                       Assert.Equal("/", main.txtTaggedDrive.Text)
+                      main.lvwApps.Items(3).Checked = True
                       main.lvwApps.Items(4).Checked = True
                       main.btnThoroughSophos.Checked = True
                       ' Tagged-drive signatures stay disabled in the Free edition; the test sets them behind that gate.
@@ -98,6 +102,60 @@ Public Class AutomationTests
         Dim sophosLog As String = File.ReadAllText(logs & "/sophos.log")
         Assert.Contains("Loaded: " & sophosSignature, sophosLog)
         Assert.Contains(" -all -sc -rec -remove ", sophosLog)
+        Dim vipreLog As String = File.ReadAllText(logs & "/vipre.log")
+        Assert.Contains("Earlier VIPRE log", vipreLog)
+        Assert.Contains("VIPRERescueScanner scan of", vipreLog)
+    End Sub
+
+    ''' <summary>Shows the list's tab and selects one of its rows, as a click on it does.</summary>
+    Private Shared Sub PickRow(ByVal tabs As TabControl, ByVal list As ListView, ByVal row As Integer)
+        tabs.SelectedTab = CType(list.Parent, TabPage)
+        list.Items(row).Selected = True
+    End Sub
+
+    <Fact>
+    Sub PresetsAndPickedRowsChooseScannersAndTheirBoxes()
+        Program.Prepare()
+        RunUI(Sub()
+                  Dim main As AVERT.frmMain = ShowMain()
+                  For Each preset As Integer In {0, 2}
+                      main.bxScans.SelectedIndex = preset
+                      Assert.False(main.lvwAppsInstalled.Items(0).Checked)
+                      Assert.False(AVERT.modVariables.AVGCheck, "AVG runs in preset " & preset)
+                  Next
+                  main.bxScans.SelectedIndex = 3
+                  main.btnScan.PerformClick()
+                  ' AVG's row stays selected while a portable row is picked: the picked row's box shows.
+                  PickRow(main.tcApplications, main.lvwAppsInstalled, 0)
+                  Assert.True(main.bxAVG.Visible)
+                  PickRow(main.tcApplications, main.lvwApps, 0)
+                  Assert.Equal({True, False}, {main.boxA2.Visible, main.bxAVG.Visible})
+                  PickRow(main.tcApplications, main.lvwApps, 9)
+                  main.lvwAppsInstalled.Items(0).Selected = False
+                  PickRow(main.tcApplications, main.lvwAppsInstalled, 0)
+                  Assert.Equal({True, False}, {main.bxAVG.Visible, main.bxSpybot.Visible})
+
+                  Dim options As New AVERT.frmOptions
+                  options.Show()
+                  PickRow(options.tcApplications, options.lvwAppsInstalled, 0)
+                  PickRow(options.tcApplications, options.lvwApps, 0)
+                  Assert.Equal({True, False}, {options.boxA2.Visible, options.bxAVG.Visible})
+              End Sub)
+    End Sub
+
+    <Fact>
+    Sub SignatureSettingsAreReadBackFromTheProgramFolder()
+        Dim signatures As New AVERT.jaldedexignatures
+        Dim workingDirectory As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            signatures.createSigFile("Asquared", "http://a.example/", "Trend Micro", "http://t.example/", "", "", "", "", "", "", "user", "secret")
+        Finally
+            Environment.CurrentDirectory = workingDirectory
+        End Try
+        Dim url As New TextBox
+        signatures.readReport("Trend Micro", url)
+        Assert.Equal("http://t.example/", url.Text)
     End Sub
 
     <Fact>

@@ -9,9 +9,10 @@ Public Class MainWindowTests
     <InlineData("22", True, "AVERT is up to date")>
     <InlineData("23", True, "An update for AVERT is available.")>
     <InlineData("22", False, "An internet connection could not be established!")>
+    <InlineData(Nothing, True, "The update information could not be downloaded.")>
     Sub UpdateCheckTellsTheOutcome(ByVal served As String, ByVal serverAnswers As Boolean, ByVal message As String)
         Program.Prepare()
-        File.WriteAllText(UpdateText, served)
+        If served Is Nothing Then File.Delete(UpdateText) Else File.WriteAllText(UpdateText, served)
         If Not serverAnswers Then Stubs.Run.Server(Program.RunFolder, True)
         Try
             RunUI(Sub()

@@ -88,30 +88,53 @@ Public Class ToolsTests
               End Sub)
     End Sub
 
-    <Fact>
-    Sub AsuDownloadsSignaturesIntoTheChosenFolder()
-        Program.Prepare("Sophos", "TrendMicro", "Vba32")
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Sub AsuDownloadsSignaturesIntoTheChosenFolder(ByVal trendConfigAndUpdaterThere As Boolean)
+        Program.Prepare("Sophos", "TrendMicro", "Vba32", "SpybotSD")
         Dim target As String = Program.RunFolder & "/asu"
         If Directory.Exists(target) Then Directory.Delete(target, True)
-        RunUI(Sub()
-                  Dim main As AVERT.frmMain = ShowTools()
-                  Assert.False(main.pnASU.Enabled)
-                  ClickOn(main.pnASU)
-                  Assert.Equal(3, main.AvertWizard1.SelectedIndex)
-                  main.txtUpdateDirASU.Text = target
-                  Dim boxes As New Boxes(Function(text) DialogResult.OK)
-                  main.btnDownloadSigsTagged.PerformClick()
-                  WaitFor(Function() boxes.Texts.Count = 1, 20)
-                  Assert.Equal("The signature downloads are done.", boxes.Texts(0))
-                  Dim steps As String() = main.lvwTasks.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
-                  Assert.Equal(8, steps.Length)
-                  Assert.Contains(steps, Function(s) s.Contains("trend_signatures.zip"))
-                  Assert.Contains(steps, Function(s) s.StartsWith("x  -y") AndAlso s.Contains("Scanners\Vba32\*.zip"))
-                  Assert.Contains(steps, Function(s) s.Contains("sophos_signatures.zip"))
-              End Sub)
-        For Each zip As String In {"Sophos/sophos_signatures.zip", "TrendMicro/trend_signatures.zip", "Vba32/vba32_signatures.zip"}
-            Assert.True(File.Exists(target & "/" & zip), zip)
-        Next
+        Dim opr As String = Program.RunFolder & "/www/www.trendmicro.com/ftp/products/pattern/opr.ini"
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        If Not trendConfigAndUpdaterThere Then
+            ' The server lacks Trend Micro's configuration, and PATH has 7za and wget but no update.bat.
+            File.Move(opr, opr & ".away")
+            Dim tools As String = Program.RunFolder & "/tools"
+            Directory.CreateDirectory(tools)
+            File.Copy(Stubs.Run.StubsFolder & "/path/7za", tools & "/7za", True)
+            File.Copy(Stubs.Run.StubsFolder & "/path/wget", tools & "/wget", True)
+            Environment.SetEnvironmentVariable("PATH", path.Replace(Stubs.Run.StubsFolder & "/path", tools))
+        End If
+        Dim steps As String() = Nothing
+        Try
+            RunUI(Sub()
+                      Dim main As AVERT.frmMain = ShowTools()
+                      Assert.False(main.pnASU.Enabled)
+                      ClickOn(main.pnASU)
+                      Assert.Equal(3, main.AvertWizard1.SelectedIndex)
+                      main.txtUpdateDirASU.Text = target
+                      Dim boxes As New Boxes(Function(text) DialogResult.OK)
+                      main.btnDownloadSigsTagged.PerformClick()
+                      WaitFor(Function() boxes.Texts.Contains("The signature downloads are done."), 30)
+                      Assert.Equal(If(trendConfigAndUpdaterThere, 1, 2), boxes.Texts.Count)
+                      If Not trendConfigAndUpdaterThere Then Assert.StartsWith("There was an issue downloading the configuration file for Trend Micro", boxes.Texts(0))
+                      steps = main.lvwTasks.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+                  End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+            If File.Exists(opr & ".away") Then File.Move(opr & ".away", opr)
+        End Try
+        Assert.Contains(steps, Function(s) s.StartsWith("x  -y") AndAlso s.Contains("Scanners\Vba32\*.zip"))
+        Assert.Contains(steps, Function(s) s.Contains("sophos_signatures.zip"))
+        Assert.Equal(trendConfigAndUpdaterThere, steps.Any(Function(s) s.Contains("trend_signatures.zip")))
+        Assert.Equal(Not trendConfigAndUpdaterThere, steps.Any(Function(s) s.StartsWith("update.bat: ")))
+        Assert.True(File.Exists(target & "/Sophos/sophos_signatures.zip"))
+        ' Spybot's download is unpacked in its folder; Mono cannot start the zip step after it, whose quoted folder ends in \".
+        Assert.True(File.Exists(target & "/SpybotSD/Includes/spybotsd.sbi"))
+        Assert.Contains(steps, Function(s) s.StartsWith("7za: "))
+        Assert.Equal(trendConfigAndUpdaterThere, File.Exists(target & "/TrendMicro/trend_signatures.zip"))
+        Assert.Equal(trendConfigAndUpdaterThere, File.Exists(target & "/Vba32/vba32.udb"))
     End Sub
 
     <Fact>
