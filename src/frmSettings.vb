@@ -100,43 +100,43 @@ Public Class frmSettings
     Private Sub Download()
 
         If modVariables.DownloadAsquared = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Asquared\a2cmd.zip"" ""http://downloads.example/Scanners/a2cmd.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Asquared\a2cmd.zip"" ""https://downloads.example/Scanners/a2cmd.zip""")
         End If
 
         If modVariables.DownloadClamWin = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\ClamWin\ClamWin.zip"" ""http://downloads.example/Scanners/ClamWin.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\ClamWin\ClamWin.zip"" ""https://downloads.example/Scanners/ClamWin.zip""")
         End If
 
         If modVariables.DownloadTrendMicro = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\TrendMicro\sysclean.zip"" ""http://downloads.example/Scanners/sysclean.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\TrendMicro\sysclean.zip"" ""https://downloads.example/Scanners/sysclean.zip""")
         End If
 
         If modVariables.DownloadSophos = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Sophos\SAV32CLI.zip"" ""http://downloads.example/Scanners/SAV32CLI.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Sophos\SAV32CLI.zip"" ""https://downloads.example/Scanners/SAV32CLI.zip""")
         End If
 
         If modVariables.DownloadPanda = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Panda\pavcl.zip"" ""http://downloads.example/Scanners/pavcl.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Panda\pavcl.zip"" ""https://downloads.example/Scanners/pavcl.zip""")
         End If
 
         If modVariables.DownloadAvira = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\AviraAntivir\scancl.zip"" ""http://downloads.example/Scanners/scancl.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\AviraAntivir\scancl.zip"" ""https://downloads.example/Scanners/scancl.zip""")
         End If
 
         If modVariables.DownloadVba32 = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Vba32\vba32.zip"" ""http://downloads.example/Scanners/vba32.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\Vba32\vba32.zip"" ""https://downloads.example/Scanners/vba32.zip""")
         End If
 
         If modVariables.DownloadVirusBuster = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\VirusBuster\VirusBuster.zip"" ""http://downloads.example/Scanners/VirusBuster.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\VirusBuster\VirusBuster.zip"" ""https://downloads.example/Scanners/VirusBuster.zip""")
         End If
 
         If modVariables.DownloadSpybot = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\SpybotSD\SpybotSD.zip"" ""http://downloads.example/Scanners/SpybotSD.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\SpybotSD\SpybotSD.zip"" ""https://downloads.example/Scanners/SpybotSD.zip""")
         End If
 
         If modVariables.DownloadVIPRE = True Then
-            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\VIPRE\VIPRE.zip"" ""http://downloads.example/Scanners/VIPRE.zip""")
+            scanDL("-t 50 -r -O """ & Application.StartupPath & "\Scanners\VIPRE\VIPRE.zip"" ""https://downloads.example/Scanners/VIPRE.zip""")
         End If
 
         updateUI()

@@ -10,6 +10,8 @@ Imports System.IO.Compression
 Public Module Run
     Public ReadOnly StubsFolder As String = Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory & "/../../stubs")
     Public Const Proxy As String = "http://127.0.0.1:8731"
+    Public Const TlsProxy As String = "http://127.0.0.1:8733"
+    Private tunnel As Net.Sockets.TcpListener
 
     ' Per scanner: its folder under Scanners, its zip, and the files the zip holds.
     Public ReadOnly Scanners As New Dictionary(Of String, String()) From {
@@ -23,6 +25,9 @@ Public Module Run
     Public Sub SetEnvironment(ByVal runFolder As String)
         Environment.SetEnvironmentVariable("PATH", StubsFolder & "/path:" & Environment.GetEnvironmentVariable("PATH"))
         Environment.SetEnvironmentVariable("http_proxy", Proxy)
+        Environment.SetEnvironmentVariable("https_proxy", TlsProxy)
+        ' wget trusts the run's certificate, as a machine trusts the real hosts' ones.
+        Environment.SetEnvironmentVariable("WGETRC", runFolder & "/wgetrc")
         Environment.SetEnvironmentVariable("MONO_IOMAP", "all")
         Environment.SetEnvironmentVariable("SystemDrive", runFolder & "/C")
         Environment.SetEnvironmentVariable("TEMP", runFolder & "/Temp")
@@ -72,19 +77,70 @@ Public Module Run
         File.WriteAllText(www & "/update.virusbuster.hu/pub12/vbuster/vdb12/vbuster.vdb", "VirusBuster signatures")
     End Sub
 
-    ''' <summary>Starts (or with stop, stops) nginx on the run folder's www.</summary>
+    ''' <summary>
+    ''' Starts (or with stop, stops) nginx on the run folder's www, with a certificate for the hosts
+    ''' AVERT reaches over https, and the tunnel that leads https_proxy's CONNECT requests to it.
+    ''' </summary>
     Public Sub Server(ByVal runFolder As String, Optional ByVal stopIt As Boolean = False)
         Directory.CreateDirectory(runFolder & "/tmp")
+        If Not File.Exists(runFolder & "/tls/cert.pem") Then
+            Directory.CreateDirectory(runFolder & "/tls")
+            Dim request As String = "req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=downloads.example -addext subjectAltName=DNS:downloads.example"
+            Using openssl As Process = Process.Start(New ProcessStartInfo("openssl", request & " -keyout """ & runFolder & "/tls/key.pem"" -out """ & runFolder & "/tls/cert.pem""") With {.UseShellExecute = False, .RedirectStandardError = True})
+                openssl.StandardError.ReadToEnd()
+                openssl.WaitForExit()
+            End Using
+            File.WriteAllText(runFolder & "/wgetrc", "ca_certificate = " & runFolder & "/tls/cert.pem" & vbLf)
+        End If
+        File.Copy(StubsFolder & "/nginx.conf", runFolder & "/nginx.conf", True)
         Dim nginx As String = If(File.Exists("/usr/sbin/nginx"), "/usr/sbin/nginx", "nginx")
-        Dim args As String = "-p """ & runFolder & "/"" -c """ & StubsFolder & "/nginx.conf""" & If(stopIt, " -s stop", "")
+        Dim args As String = "-p """ & runFolder & "/"" -c """ & runFolder & "/nginx.conf""" & If(stopIt, " -s stop", "")
         Using p As Process = Process.Start(New ProcessStartInfo(nginx, args) With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
+        If tunnel Is Nothing Then
+            tunnel = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, New Uri(TlsProxy).Port)
+            tunnel.Start()
+            Dim accept As New Threading.Thread(Sub()
+                                                   While True
+                                                       Dim client As Net.Sockets.TcpClient = tunnel.AcceptTcpClient()
+                                                       Threading.ThreadPool.QueueUserWorkItem(Sub() Join(client))
+                                                   End While
+                                               End Sub) With {.IsBackground = True}
+            accept.Start()
+        End If
         ' nginx removes its pid file once it has stopped.
         Dim until As Date = Now.AddSeconds(10)
         While stopIt AndAlso File.Exists(runFolder & "/nginx.pid") AndAlso Now < until
             Threading.Thread.Sleep(50)
         End While
+    End Sub
+
+    ''' <summary>
+    ''' Answers a CONNECT request as a proxy does, then passes the bytes both ways between the client
+    ''' and nginx's TLS port until one side closes; while nginx is stopped the client is closed.
+    ''' </summary>
+    Private Sub Join(ByVal client As Net.Sockets.TcpClient)
+        Try
+            Using client
+                Dim fromClient As Net.Sockets.NetworkStream = client.GetStream()
+                Dim head As New Text.StringBuilder
+                While Not head.ToString().EndsWith(vbCrLf & vbCrLf)
+                    Dim b As Integer = fromClient.ReadByte()
+                    If b < 0 Then Exit Sub
+                    head.Append(ChrW(b))
+                End While
+                If Not head.ToString().StartsWith("CONNECT ") Then Exit Sub
+                Using server As New Net.Sockets.TcpClient("127.0.0.1", 8732)
+                    Dim established As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                    fromClient.Write(established, 0, established.Length)
+                    Dim toServer As Net.Sockets.NetworkStream = server.GetStream()
+                    Threading.Tasks.Task.WaitAny(fromClient.CopyToAsync(toServer), toServer.CopyToAsync(fromClient))
+                End Using
+            End Using
+        Catch ex As Exception
+            ' nginx is stopped or a side closed: the client sees its connection end.
+        End Try
     End Sub
 
     ''' <summary>The system drive: an EICAR test file among clean ones. TEMP gets an old file.</summary>

@@ -62,6 +62,8 @@ Public Class MainWindowTests
             Assert.True(File.Exists(Application.StartupPath & "/Scanners/" & zip), zip)
         Next
         Assert.False(File.Exists(Application.StartupPath & "/Scanners/Sophos/SAV32CLI.zip"))
+        ' The scanners came over TLS: no plain request for them reached the server.
+        Assert.DoesNotContain("GET http://downloads.example/", File.ReadAllText(Program.RunFolder & "/access.log"))
 
         RunUI(Sub()
                   Dim main As AVERT.frmMain = ShowMain()
