@@ -263,9 +263,9 @@ Public Class frmReport
                                 ' Opened writable, so the open can fail where rights are lacking.
                                 ' A missing key or missing value also ends up in the Catch, and
                                 ' the row stays listed.
-                                Dim regKey As RegistryKey = Registry.LocalMachine.OpenSubKey(item.Tag.ToString, True)
-                                regKey.DeleteValue(item.Text)
-                                regKey.Close()
+                                Using regKey As RegistryKey = Registry.LocalMachine.OpenSubKey(item.Tag.ToString, True)
+                                    regKey.DeleteValue(item.Text)
+                                End Using
                                 ' The row leaves the list only after its value was deleted.
                                 Me.lvwGPO.Items.Remove(item)
                             Catch ex As Exception
@@ -273,9 +273,9 @@ Public Class frmReport
                             End Try
                         ElseIf item.SubItems(2).Text.StartsWith("HKCU\") = True Then
                             Try
-                                Dim regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(item.Tag.ToString, True)
-                                regKey.DeleteValue(item.Text)
-                                regKey.Close()
+                                Using regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(item.Tag.ToString, True)
+                                    regKey.DeleteValue(item.Text)
+                                End Using
                                 Me.lvwGPO.Items.Remove(item)
                             Catch ex As Exception
                                 MessageBox.Show("That registry key could not be deleted. See the error message below:" & System.Environment.NewLine() & System.Environment.NewLine & ex.Message)

@@ -30,6 +30,7 @@ Public Class jaldedex_oscleanup
                     Return mysettings
                 Catch ex As Exception
                     'We'll hit this condition if we successfully remove the value.
+                    IE_Screensaver_hkcu.Close()
                     Return String.Empty
                 End Try
             Else
@@ -48,6 +49,7 @@ Public Class jaldedex_oscleanup
                 Catch ex As Exception
                     'This is a projected success condition as the value doesn't exist and will, instead
                     'outright fail here.
+                    IE_Screensaver_hkcu.Close()
                     Return String.Empty
                 End Try
             Else
@@ -166,8 +168,8 @@ Public Class jaldedex_oscleanup
     Private Sub EnumerateKeysHKLM(ByVal lvw As ListView)
         Dim GPO_EnumeratingKeys As RegistryKey
         For i = 0 To hklm_list.Length - 1
-            ' Keys that are missing are skipped.
-            GPO_EnumeratingKeys = Registry.LocalMachine.OpenSubKey(hklm_list(i), True)
+            ' Keys that are missing are skipped. Only read here, so no write access is asked for.
+            GPO_EnumeratingKeys = Registry.LocalMachine.OpenSubKey(hklm_list(i), False)
             If Not GPO_EnumeratingKeys Is Nothing Then
                 Dim mykeynames() As String = GPO_EnumeratingKeys.GetValueNames()
                 For j = 0 To mykeynames.Length - 1
@@ -183,6 +185,7 @@ Public Class jaldedex_oscleanup
                     myitem.ImageIndex = 0
                     lvw.Items.Add(myitem)
                 Next
+                GPO_EnumeratingKeys.Close()
             End If
         Next
     End Sub
@@ -190,7 +193,7 @@ Public Class jaldedex_oscleanup
     Private Sub EnumerateKeysHKCU(ByVal lvw As ListView)
         Dim GPO_EnumeratingKeys As RegistryKey
         For i = 0 To hkcu_list.Length - 1
-            GPO_EnumeratingKeys = Registry.CurrentUser.OpenSubKey(hkcu_list(i), True)
+            GPO_EnumeratingKeys = Registry.CurrentUser.OpenSubKey(hkcu_list(i), False)
             If Not GPO_EnumeratingKeys Is Nothing Then
                 Dim mykeynames() As String = GPO_EnumeratingKeys.GetValueNames()
                 For j = 0 To mykeynames.Length - 1
@@ -202,6 +205,7 @@ Public Class jaldedex_oscleanup
                     myitem.ImageIndex = 0
                     lvw.Items.Add(myitem)
                 Next
+                GPO_EnumeratingKeys.Close()
             End If
         Next
     End Sub

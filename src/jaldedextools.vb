@@ -61,7 +61,7 @@ Public Class jaldedextools
 
     ''' <summary>
     ''' Writes only when OSVersion returns XP, Vista or 7. Any other result, including "Unknown",
-    ''' leaves the hosts file as it is, and runTools still reports success.
+    ''' leaves the hosts file as it is and throws, so runTools reports the error.
     ''' </summary>
     Private Sub resetWinHosts()
         ' we handle separate versions here as each version of Windows treats Hosts file differently
@@ -162,33 +162,36 @@ Public Class jaldedextools
             ' In this branch the localhost entries are written as comments, so localhost
             ' resolution is left to the system.
             Dim strBuild As New System.Text.StringBuilder
-            strBuild.Append("# Copyright (c) 1993-2006 Microsoft Corp.")
-            strBuild.Append("#")
-            strBuild.Append("# This is a sample HOSTS file used by Microsoft TCP/IP for Windows.")
-            strBuild.Append("#")
-            strBuild.Append("# This file contains the mappings of IP addresses to host names. Each")
-            strBuild.Append("# entry should be kept on an individual line. The IP address should")
-            strBuild.Append("# be placed in the first column followed by the corresponding host name.")
-            strBuild.Append("# The IP address and the host name should be separated by at least one")
-            strBuild.Append("# space.")
-            strBuild.Append("#")
-            strBuild.Append("# Additionally, comments (such as these) may be inserted on individual")
-            strBuild.Append("# lines or following the machine name denoted by a '#' symbol.")
-            strBuild.Append("#")
-            strBuild.Append("# For example:")
-            strBuild.Append("#")
-            strBuild.Append("#      102.54.94.97     rhino.acme.com          # source server")
+            strBuild.AppendLine("# Copyright (c) 1993-2006 Microsoft Corp.")
+            strBuild.AppendLine("#")
+            strBuild.AppendLine("# This is a sample HOSTS file used by Microsoft TCP/IP for Windows.")
+            strBuild.AppendLine("#")
+            strBuild.AppendLine("# This file contains the mappings of IP addresses to host names. Each")
+            strBuild.AppendLine("# entry should be kept on an individual line. The IP address should")
+            strBuild.AppendLine("# be placed in the first column followed by the corresponding host name.")
+            strBuild.AppendLine("# The IP address and the host name should be separated by at least one")
+            strBuild.AppendLine("# space.")
+            strBuild.AppendLine("#")
+            strBuild.AppendLine("# Additionally, comments (such as these) may be inserted on individual")
+            strBuild.AppendLine("# lines or following the machine name denoted by a '#' symbol.")
+            strBuild.AppendLine("#")
+            strBuild.AppendLine("# For example:")
+            strBuild.AppendLine("#")
+            strBuild.AppendLine("#      102.54.94.97     rhino.acme.com          # source server")
             strBuild.Append("#       38.25.63.10     x.acme.com              # x client host")
             strBuild.AppendLine()
             strBuild.AppendLine()
-            strBuild.Append("# localhost name resolution is handle within DNS itself.")
-            strBuild.Append("#       127.0.0.1       localhost")
+            strBuild.AppendLine("# localhost name resolution is handle within DNS itself.")
+            strBuild.AppendLine("#       127.0.0.1       localhost")
             strBuild.Append("#       ::1             localhost")
 
             Dim hostsWrite As New StreamWriter(Environment.GetEnvironmentVariable("windir", EnvironmentVariableTarget.Machine) & "\System32\Drivers\etc\hosts")
             hostsWrite.WriteLine(strBuild)
             hostsWrite.Close()
 
+        Else
+            ' Nothing is written, so runTools reports the error rather than a reset.
+            Throw New PlatformNotSupportedException("AVERT does not know the hosts file of " & winVersion & ", so it was not reset.")
         End If
     End Sub
 
@@ -204,6 +207,7 @@ Public Class jaldedextools
             ' Blanking ProxyServer means re-enabling the proxy later will not bring back the old
             ' server.
             inetProxyKey.SetValue("ProxyServer", "", RegistryValueKind.String)
+            inetProxyKey.Close()
         End If
     End Sub
 
@@ -247,8 +251,8 @@ Public Class jaldedextools
                     Case 0
                         os = "Windows 95"
                     Case 10
-                        Select Case Environment.OSVersion.Version.Revision.ToString()
-                            Case "2222A"
+                        Select Case Environment.OSVersion.Version.Build
+                            Case 2222
                                 os = "Windows 98 Second Edition"
                             Case Else
                                 os = "Windows 98"

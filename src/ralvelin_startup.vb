@@ -15,6 +15,8 @@ Public Class ralvelin_startup
         Public sztypename As String
     End Structure
 
+    Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
+
     Private Declare Ansi Function SHGetFileInfo Lib "shell32" Alias _
                                                 "SHGetFileInfo" (ByVal pszPath As String, _
                                                 ByVal dwFileAttributes As Integer, _
@@ -142,6 +144,7 @@ Public Class ralvelin_startup
                         AppendToArray(aKeyNames, aSubKey(i) & "\" & aValueNames(k))
                     End If
                 Next
+                regKey.Close()
             End If
         Next
 
@@ -160,6 +163,7 @@ Public Class ralvelin_startup
             regKey = Registry.LocalMachine.OpenSubKey(aSubKey(i), True)
             If regKey Is Nothing Then Continue For
             sSubkeys = regKey.GetSubKeyNames
+            regKey.Close()
 
             For j As Integer = 0 To sSubkeys.Length - 1
                 regKey = Registry.LocalMachine.OpenSubKey(CStr(aSubKey(i) & "\" & sSubkeys.GetValue(j)), True)
@@ -190,6 +194,7 @@ Public Class ralvelin_startup
                         AppendToArray(aKeyNamesIfAdd, CStr(regKey.GetValue("item") & "|" & regKey.GetValue("backup") & "|" & regKey.GetValue("path")))
                     End If
                 End If
+                regKey.Close()
             Next
         Next
 
@@ -276,6 +281,8 @@ Public Class ralvelin_startup
             ico = System.Drawing.Icon.FromHandle(fi.hicon)
 
             m_imglist.Images.Add(ico)
+            ' The list keeps its own copy; the shell's icon handle is the caller's to destroy.
+            DestroyIcon(fi.hicon)
             ' The new image is always last, and Load clears images with the rows, so the index
             ' stays aligned.
             lvi.ImageIndex = m_imglist.Images.Count - 1
@@ -363,15 +370,22 @@ Public Class ralvelin_startup
         If File.Exists(sSource) = True Then
             File.Copy(sSource, sTmp, True)
         Else
+            ' The command was stored as "target" arguments (ExtractAllShortcutsInPath): split it.
+            Dim sArguments As String = ""
+            If sCmd.StartsWith("""") AndAlso sCmd.IndexOf("""", 1) > 0 Then
+                sArguments = sCmd.Substring(sCmd.IndexOf("""", 1) + 1).Trim()
+                sCmd = sCmd.Substring(1, sCmd.IndexOf("""", 1) - 1)
+            End If
             OldShell = CreateObject("WScript.Shell")
             MyLink = OldShell.CreateShortcut(sTmp)
             With MyLink
                 .TargetPath = sCmd
+                .Arguments = sArguments
                 .WindowStyle = 1
                 .Description = sDecriptor
 
                 'The name of the directory that contains the target
-                .WorkingDirectory = sTmp
+                .WorkingDirectory = Path.GetDirectoryName(sCmd)
 
                 'The drive letter and path to the link's icon
                 .IconLocation = sCmd
@@ -521,9 +535,10 @@ Public Class ralvelin_startup
         sValue = TrimLeftCell(sKeyName, "\")
 
         sKey = m_aRootKeyName(LOC_MACH_IDX) & "\" & cMSConfigKey & "\" & cStartupreg & "\" & sKey
-        ' CheckAndTrimFile rewrites sCmd, so the command stored below is the trimmed or resolved
-        ' file path rather than the full command line.
-        sItem = CStr(IIf(CheckAndTrimFile(sCmd) = True, Path.GetFileNameWithoutExtension(sCmd), ""))
+        ' CheckAndTrimFile rewrites its argument, so it gets a copy: the command stored below is
+        ' the full command line, arguments included, that re-enabling writes back.
+        Dim sFile As String = sCmd
+        sItem = CStr(IIf(CheckAndTrimFile(sFile) = True, Path.GetFileNameWithoutExtension(sFile), ""))
         'assign the value to reg
         m_aChgReg.Add(sKey & "\command")
         m_aChgReg.Add(sCmd)
@@ -640,7 +655,8 @@ Public Class ralvelin_startup
 
     Private Function ExtractAllShortcutsInPath(ByVal sPath As String, Optional ByRef aShortcuts() As String = Nothing) As String()
         Dim aCmds() As String
-        ReDim aCmds(0)
+        ' No slot of its own: an empty folder gives no entry, as its file list does.
+        ReDim aCmds(-1)
 
         Dim supStr As String()
         supStr = Directory.GetFiles(sPath)

@@ -10,9 +10,10 @@ Public Class ralvelintools
 
         Try
 
-            Dim getRegKey As RegistryKey
-            getRegKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System", True)
-            getRegKey.DeleteValue("DisableTaskMgr")
+            ' A missing key or value leaves nothing to remove.
+            Using getRegKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System", True)
+                If getRegKey IsNot Nothing Then getRegKey.DeleteValue("DisableTaskMgr", False)
+            End Using
             MessageBox.Show("Success!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         Catch ex As Exception
@@ -122,32 +123,36 @@ Public Class ralvelintools
                 Case "Windows 7"
 
                     Dim sBuilder As New StringBuilder()
-                    sBuilder.Append("# Copyright (c) 1993-2006 Microsoft Corp.")
-                    sBuilder.Append("#")
-                    sBuilder.Append("# This is a sample HOSTS file used by Microsoft TCP/IP for Windows.")
-                    sBuilder.Append("#")
-                    sBuilder.Append("# This file contains the mappings of IP addresses to host names. Each")
-                    sBuilder.Append("# entry should be kept on an individual line. The IP address should")
-                    sBuilder.Append("# be placed in the first column followed by the corresponding host name.")
-                    sBuilder.Append("# The IP address and the host name should be separated by at least one")
-                    sBuilder.Append("# space.")
-                    sBuilder.Append("#")
-                    sBuilder.Append("# Additionally, comments (such as these) may be inserted on individual")
-                    sBuilder.Append("# lines or following the machine name denoted by a '#' symbol.")
-                    sBuilder.Append("#")
-                    sBuilder.Append("# For example:")
-                    sBuilder.Append("#")
-                    sBuilder.Append("#      102.54.94.97     rhino.acme.com          # source server")
+                    sBuilder.AppendLine("# Copyright (c) 1993-2006 Microsoft Corp.")
+                    sBuilder.AppendLine("#")
+                    sBuilder.AppendLine("# This is a sample HOSTS file used by Microsoft TCP/IP for Windows.")
+                    sBuilder.AppendLine("#")
+                    sBuilder.AppendLine("# This file contains the mappings of IP addresses to host names. Each")
+                    sBuilder.AppendLine("# entry should be kept on an individual line. The IP address should")
+                    sBuilder.AppendLine("# be placed in the first column followed by the corresponding host name.")
+                    sBuilder.AppendLine("# The IP address and the host name should be separated by at least one")
+                    sBuilder.AppendLine("# space.")
+                    sBuilder.AppendLine("#")
+                    sBuilder.AppendLine("# Additionally, comments (such as these) may be inserted on individual")
+                    sBuilder.AppendLine("# lines or following the machine name denoted by a '#' symbol.")
+                    sBuilder.AppendLine("#")
+                    sBuilder.AppendLine("# For example:")
+                    sBuilder.AppendLine("#")
+                    sBuilder.AppendLine("#      102.54.94.97     rhino.acme.com          # source server")
                     sBuilder.Append("#       38.25.63.10     x.acme.com              # x client host")
                     sBuilder.AppendLine()
                     sBuilder.AppendLine()
-                    sBuilder.Append("# localhost name resolution is handle within DNS itself.")
-                    sBuilder.Append("#       127.0.0.1       localhost")
+                    sBuilder.AppendLine("# localhost name resolution is handle within DNS itself.")
+                    sBuilder.AppendLine("#       127.0.0.1       localhost")
                     sBuilder.Append("#       ::1             localhost")
 
                     Dim osWrite As New StreamWriter(Environment.GetEnvironmentVariable("windir", EnvironmentVariableTarget.Machine) & "\System32\Drivers\etc\hosts")
                     osWrite.WriteLine(sBuilder)
                     osWrite.Close()
+
+                Case Else
+                    ' Nothing is written, so no success is shown.
+                    Throw New PlatformNotSupportedException("AVERT does not know the hosts file of " & OSVersion() & ", so it was not reset.")
 
             End Select
 
@@ -175,6 +180,7 @@ Public Class ralvelintools
                 objRegistryKey.SetValue("MigrateProxy", "1", RegistryValueKind.DWord)
                 objRegistryKey.SetValue("ProxyEnable", LMproxyen, RegistryValueKind.DWord)
                 objRegistryKey.SetValue("ProxyServer", LMproxysrv, RegistryValueKind.String)
+                objRegistryKey.Close()
             End If
 
             MessageBox.Show("Success!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -200,7 +206,7 @@ Public Class ralvelintools
                     Case 0
                         osVer = "Windows 95"
                     Case 10
-                        If Environment.OSVersion.Version.Revision.ToString() = "2222A" Then
+                        If Environment.OSVersion.Version.Build = 2222 Then
                             osVer = "Windows 98 Second Edition"
                         Else
                             osVer = "Windows 98"

@@ -29,8 +29,13 @@ Public Class ToolsTests
                   Assert.False(main.lblART.Font.Bold)
                   Dim boxes As New Boxes(Function(text) DialogResult.OK)
                   ClickLink(main.lblFix_SysTools)
+                  ' No hosts file is known for this OS: nothing is written, and that is what is shown.
+                  ClickLink(main.lblFix_WinHosts)
                   ClickLink(main.lblFix_Proxy)
-                  Assert.Equal({"Success!", "Success!"}, boxes.Texts)
+                  Assert.Equal({"Success!", "AVERT does not know the hosts file of Unix, so it was not reset.", "Success!"}, boxes.Texts)
+                  AVERT.modVariables.WinHostsCheck = True
+                  Call New AVERT.jaldedextools().runTools(New PictureBox, New Label, New Label)
+                  Assert.StartsWith("There was an error", AVERT.modVariables.winHostsFileAction)
               End Sub)
         Assert.Null(Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System").GetValue("DisableTaskMgr"))
         Dim settings As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Internet Settings")
