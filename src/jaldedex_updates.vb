@@ -141,9 +141,13 @@ Public Class jaldedex_updates
         End If
 
         If (TrendMicroCheck.Equals(True) And TrendMicroInstalled.Equals(True)) Then
-            downloadFile()
-            processNames.Enqueue(wc_exited(Me, Nothing))
-            processNames.Enqueue(updateSignaturesZip(TrendMicroZipUpdateURL))
+            ' Without its configuration file Trend Micro keeps its signatures; the rest of the run goes on.
+            Try
+                downloadFile()
+                processNames.Enqueue(wc_exited(Me, Nothing))
+                processNames.Enqueue(updateSignaturesZip(TrendMicroZipUpdateURL))
+            Catch ex As Exception
+            End Try
         End If
 
         If (SophosCheck.Equals(True) And SophosInstalled.Equals(True)) Then

@@ -14,6 +14,10 @@ Public Class AutomationTests
                                                                       steps.Add(progress.lblTask.Text)
                                                                   End SyncLock
                                                               End Sub
+                     ' The task shown when the window is found; repeats of it raise no TextChanged.
+                     SyncLock steps
+                         steps.Add(progress.lblTask.Text)
+                     End SyncLock
                      Return True
                  End Function)
         Dim boxes As New Boxes(Function(text) DialogResult.Yes)
@@ -27,25 +31,32 @@ Public Class AutomationTests
     End Function
 
     <Theory>
-    <InlineData(True)>
-    <InlineData(False)>
-    Sub BalancedRunSavesReportLogsAndRegistryBackup(ByVal removeInfections As Boolean)
+    <InlineData(True, True)>
+    <InlineData(False, False)>
+    Sub BalancedRunSavesReportLogsAndRegistryBackup(ByVal removeInfections As Boolean, ByVal trendConfigServed As Boolean)
         Program.Prepare("Asquared", "ClamWin", "TrendMicro", "SpybotSD")
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\AVERT Test")
             key.SetValue("Marker", "removals " & removeInfections)
         End Using
+        ' Without Trend Micro's configuration on the server its update is left out and the run goes on.
+        Dim opr As String = Program.RunFolder & "/www/www.trendmicro.com/ftp/products/pattern/opr.ini"
+        If Not trendConfigServed Then File.Move(opr, opr & ".away")
         Dim steps As List(Of String) = Nothing
-        RunUI(Sub()
-                  Dim main As AVERT.frmMain = ShowMain()
-                  main.chkRemoveInfections.Checked = removeInfections
-                  main.bxScans.SelectedIndex = 1
-                  steps = RunAutomation(main, main.btnScan)
-                  Dim report As AVERT.frmReport = OpenForm(Of AVERT.frmReport)()
-                  Assert.Equal({"Asquared Quick", "ClamWin Quick", "Trend Micro Blended", "Spybot S&D Quick"},
-                               report.lvwScanners.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(1).Text))
-                  report.btnClose.PerformClick()
-                  Assert.True(main.Visible)
-              End Sub)
+        Try
+            RunUI(Sub()
+                      Dim main As AVERT.frmMain = ShowMain()
+                      main.chkRemoveInfections.Checked = removeInfections
+                      main.bxScans.SelectedIndex = 1
+                      steps = RunAutomation(main, main.btnScan)
+                      Dim report As AVERT.frmReport = OpenForm(Of AVERT.frmReport)()
+                      Assert.Equal({"Asquared Quick", "ClamWin Quick", "Trend Micro Blended", "Spybot S&D Quick"},
+                                   report.lvwScanners.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(1).Text))
+                      report.btnClose.PerformClick()
+                      Assert.True(main.Visible)
+                  End Sub)
+        Finally
+            If Not trendConfigServed Then File.Move(opr & ".away", opr)
+        End Try
 
         Dim expected As String() = {"7za", "Signature Updates", "Asquared", "ClamWin", "Trend Micro", "Spybot S&D", "CCleaner", "Registry Export"}
         Dim at As Integer = 0
@@ -59,6 +70,7 @@ Public Class AutomationTests
         Dim logs As String = RunLogs()
         Assert.Equal({"asquared.log", "clamwin.log", "spybot.log", "trendmicro.log"}, Directory.GetFiles(logs).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
         Assert.Contains("Infected: " & Program.Eicar, File.ReadAllText(logs & "/asquared.log"))
+        Assert.Equal(trendConfigServed, File.ReadAllText(logs & "/trendmicro.log").Contains("Loaded: lpt$vpn.12345"))
         Assert.Equal(Not removeInfections, File.Exists(Program.Eicar))
         Assert.Equal(removeInfections, File.ReadAllText(logs & "/asquared.log").Contains("Deleted: " & Program.Eicar))
         Assert.Contains("""Marker""=""removals " & removeInfections & """", File.ReadAllText(Directory.GetFiles(AppData & "/Registry", "*.reg").Single()))
