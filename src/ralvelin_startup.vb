@@ -372,9 +372,10 @@ Public Class ralvelin_startup
         Else
             ' The command was stored as "target" arguments (ExtractAllShortcutsInPath): split it.
             Dim sArguments As String = ""
-            If sCmd.StartsWith("""") AndAlso sCmd.IndexOf("""", 1) > 0 Then
-                sArguments = sCmd.Substring(sCmd.IndexOf("""", 1) + 1).Trim()
-                sCmd = sCmd.Substring(1, sCmd.IndexOf("""", 1) - 1)
+            Dim nClosingQuote As Integer = If(sCmd.StartsWith(""""), sCmd.IndexOf("""", 1), -1)
+            If nClosingQuote > 0 Then
+                sArguments = sCmd.Substring(nClosingQuote + 1).Trim()
+                sCmd = sCmd.Substring(1, nClosingQuote - 1)
             End If
             OldShell = CreateObject("WScript.Shell")
             MyLink = OldShell.CreateShortcut(sTmp)

@@ -83,7 +83,7 @@ Public Module Run
     ''' </summary>
     Public Sub Server(ByVal runFolder As String, Optional ByVal stopIt As Boolean = False)
         Directory.CreateDirectory(runFolder & "/tmp")
-        If Not File.Exists(runFolder & "/tls/cert.pem") Then
+        If Not stopIt AndAlso Not File.Exists(runFolder & "/tls/cert.pem") Then
             Directory.CreateDirectory(runFolder & "/tls")
             Dim request As String = "req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=downloads.example -addext subjectAltName=DNS:downloads.example"
             Using openssl As Process = Process.Start(New ProcessStartInfo("openssl", request & " -keyout """ & runFolder & "/tls/key.pem"" -out """ & runFolder & "/tls/cert.pem""") With {.UseShellExecute = False, .RedirectStandardError = True})
@@ -98,7 +98,7 @@ Public Module Run
         Using p As Process = Process.Start(New ProcessStartInfo(nginx, args) With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
-        If tunnel Is Nothing Then
+        If Not stopIt AndAlso tunnel Is Nothing Then
             tunnel = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, New Uri(TlsProxy).Port)
             tunnel.Start()
             Dim accept As New Threading.Thread(Sub()
