@@ -10,6 +10,7 @@ Partial Public Class frmMain
     Private IsCustomScansChosen As Boolean = False
     Private path As String = String.Empty
 
+#Region " Windows Form Designer generated code "
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -27,5 +28,6 @@ Partial Public Class frmMain
             MyBase.Dispose(disposing)
         End Try
     End Sub
+#End Region
 
 End Class
