@@ -3,7 +3,7 @@ Partial Public Class frmMain
 
     'Required by the Windows Form Designer
 
-    Private ducklogs As New jaldedex_logs()
+    Private logs As New jaldedex_logs()
     Private WithEvents asu As New jaldedex_asu()
     Private currentVersion As Integer = 22
     Private newVersion As Integer = 0

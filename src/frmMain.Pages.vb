@@ -12,9 +12,9 @@ Partial Public Class frmMain
         bxCCleaner.SelectedIndex = 0
         bxRegistry.SelectedIndex = 0
         bxCleanup.SelectedIndex = 0
-        Dim ud As New jaldedexconfig
-        ud.scannerChecksPortable(lvwApps)
-        ud.scannerChecksInstalled(lvwAppsInstalled)
+        Dim config As New jaldedexconfig
+        config.scannerChecksPortable(lvwApps)
+        config.scannerChecksInstalled(lvwAppsInstalled)
     End Sub
 
     Private Sub btnScan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan.Click
@@ -288,7 +288,7 @@ Partial Public Class frmMain
     Private Sub bxReports_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bxReports.SelectedIndexChanged
         Dim report As New ralvelinreport
         report.readReport(bxReports.Text, lblStartDateTime, lblEndDateTime, lblAutomationTime, lvwScanners, rtbSettings)
-        ducklogs.gatherLogs(lvwLogs, bxReports)
+        logs.gatherLogs(lvwLogs, bxReports)
     End Sub
 
     Private Sub lvwLogs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvwLogs.SelectedIndexChanged
@@ -368,10 +368,10 @@ Partial Public Class frmMain
 #Region "Update"
 
     Private Sub picUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picUpdate.Click
-        Dim ud As New jaldedex
+        Dim processAutomater As New jaldedex
 
         'Check our Internet connection
-        If ud.IsConnectionAvailable = False Then
+        If processAutomater.IsConnectionAvailable = False Then
             MessageBox.Show("An internet connection could not be established! Please check the connection and try again.", "AVERT Internet Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -562,13 +562,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
-        Dim includeRestorePoint As Integer
+        Dim answer As Integer
         If lvwReg.SelectedItems.Count = 0 Then
             MessageBox.Show("No registry file chosen!", "Invalid Selection", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         Else
-            includeRestorePoint = MessageBox.Show("Are you sure you'd like to import this registry backup?" & Environment.NewLine & Environment.NewLine & "AVERT will be inaccesible until finished", "", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
-            Select Case includeRestorePoint
+            answer = MessageBox.Show("Are you sure you'd like to import this registry backup?" & Environment.NewLine & Environment.NewLine & "AVERT will be inaccesible until finished", "", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+            Select Case answer
                 Case DialogResult.Yes
                     path = lvwReg.SelectedItems(0).Tag.ToString
                     Me.Enabled = False

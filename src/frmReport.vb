@@ -7,7 +7,7 @@ Public Class frmReport
 
   Private StartUpLoad As ralvelin_startup
   Private oscleanup As New jaldedex_oscleanup
-  Private ducks As New jaldedex
+  Private processAutomater As New jaldedex
   Const SPI_SETDESKWALLPAPER As Integer = 20
   Const SPIF_UPDATEINIFILE As Integer = &H1
 
@@ -19,7 +19,7 @@ Public Class frmReport
   End Sub
 
 #Region "Form Load"
-  Dim duckreport As New ralvelinreport
+  Dim reports As New ralvelinreport
 
   Private Sub fmReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -28,14 +28,14 @@ Public Class frmReport
 
     'We need to create the logs, reports, certificates, etc.
     '   directories if they arent already in existance
-    ducks.CreateDirectories()
+    processAutomater.CreateDirectories()
 
     'We need to create the report directory if it isnt already
     '   present
-    duckreport.createReportDirectory()
+    reports.createReportDirectory()
 
     'Umm, more of the same, as everything before was working fine ;-)
-    duckreport.registerScanners(lvwScanners)
+    reports.registerScanners(lvwScanners)
 
     'This code displays start and end time on load
 
@@ -150,15 +150,11 @@ Public Class frmReport
     End Select
   End Function
 
-  ''' <summary>
-  ''' utilized is True, so the second case matches when RunTemps is True.
-  ''' </summary>
   Private Function wasCCleanerUtilized() As String
-    Dim utilized As Boolean = True
     Select Case RunTemps
       Case False
         Return "Not utilized"
-      Case utilized
+      Case True
         Return "Ran successfully"
     End Select
     Return String.Empty
@@ -174,7 +170,7 @@ Public Class frmReport
     settingsBuilder.AppendLine()
 
     ' Short labels get two tabs and longer ones one, so the values line up.
-    settingsBuilder.Append(vbTab & "User:" & vbTab & vbTab & Environment.UserName.ToString)
+    settingsBuilder.Append(vbTab & "User:" & vbTab & vbTab & Environment.UserName)
     settingsBuilder.AppendLine()
 
     settingsBuilder.Append(vbTab & "OS:" & vbTab & vbTab & My.Computer.Info.OSFullName)
@@ -219,7 +215,7 @@ Public Class frmReport
   ''' what the labels and settings box show at that moment.
   ''' </summary>
   Private Sub frmReport_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-    duckreport.createReport(lblStartDateTime.Text, lblEndDateTime.Text, lblAutomationTime.Text, rtbSettings.Text, lvwScanners)
+    reports.createReport(lblStartDateTime.Text, lblEndDateTime.Text, lblAutomationTime.Text, rtbSettings.Text, lvwScanners)
     ' Puts the main window back on its first page with all tasks ticked before it is shown again.
     frmMain.AvertWizard.SelectedIndex = 0
     frmMain.chkScans.Checked = True

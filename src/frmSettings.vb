@@ -145,20 +145,20 @@ Public Class frmSettings
 
     Private Sub scanDL(ByVal args As String)
 
-        Dim RunScan As New Process()
-        RunScan.StartInfo.FileName = "wget.exe"
-        RunScan.StartInfo.WorkingDirectory = Application.StartupPath & "\Utilities\wget"
-        RunScan.StartInfo.Arguments = args
-        RunScan.Start()
-        RunScan.WaitForExit()
-        RunScan.Dispose()
+        Dim scannerDownload As New Process()
+        scannerDownload.StartInfo.FileName = "wget.exe"
+        scannerDownload.StartInfo.WorkingDirectory = Application.StartupPath & "\Utilities\wget"
+        scannerDownload.StartInfo.Arguments = args
+        scannerDownload.Start()
+        scannerDownload.WaitForExit()
+        scannerDownload.Dispose()
 
     End Sub
 
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
 
-        Dim uni As New jaldedex
-        uni.CreateLocalDirectories()
+        Dim processAutomater As New jaldedex
+        processAutomater.CreateLocalDirectories()
 
         Dim result As DialogResult
         Dim dlThread As Thread

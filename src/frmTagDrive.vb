@@ -14,12 +14,12 @@ Public Class frmTagDrive
         Dim divG As Double = CLng(divM / 1024)
         If divK >= 1024 Then
             If divM >= 1024 Then
-                size = CType(Math.Round(divG), String) & " GB".ToString
+                size = Math.Round(divG) & " GB"
             Else
-                size = CType(Math.Round(divM), String) & " MB".ToString
+                size = Math.Round(divM) & " MB"
             End If
         Else
-            size = CType(Math.Round(divK), String) & " KB".ToString
+            size = Math.Round(divK) & " KB"
         End If
         Return size
     End Function

@@ -7,7 +7,7 @@ Imports System.Net
 ''' starts and AllProcessesCompleted follows the last one. Both are raised on process threads.
 ''' </summary>
 Public Class jaldedex
-    Public processNames As New Queue(Of Process)
+    Public processQueue As New Queue(Of Process)
     Public Event ProcessStarted As EventHandler(Of MessageEventArgs)
     Public Event AllProcessesCompleted As EventHandler
 
@@ -62,24 +62,24 @@ Public Class jaldedex
 
             If DownloadUpdateSignatures = True Then
                 Dim updates As New jaldedex_updates
-                updates.DownloadUpdateSignatures(processNames)
+                updates.DownloadUpdateSignatures(processQueue)
             End If
 
             ' The tagged drive is read when jaldedex_taggedhdd is built, so it is built here.
             If TaggedDriveSignatures = True Then
                 Dim taggedhdd As New jaldedex_taggedhdd
-                taggedhdd.UpdateViaTaggedDrive(processNames)
+                taggedhdd.UpdateViaTaggedDrive(processQueue)
             End If
 
             queueScans(quoted(scanDrive))
         End If
 
         If RunTemps = True Then
-            processNames.Enqueue(program(CStr(IIf(Is64BitOperatingSystem(), "ccleaner64", "ccleaner")), avertDirectory & "\CCleaner", "/AUTO"))
+            processQueue.Enqueue(program(CStr(IIf(Is64BitOperatingSystem(), "ccleaner64", "ccleaner")), avertDirectory & "\CCleaner", "/AUTO"))
         End If
 
         If RegistryCheck = True Then
-            processNames.Enqueue(program("regedit.exe", avertDirectory & "\Registry", "/e " & quoted(avertDirectory & "\Registry\" & reports.replaceCharacters_logs(DateTime.Now.ToString) & ".reg")))
+            processQueue.Enqueue(program("regedit.exe", avertDirectory & "\Registry", "/e " & quoted(avertDirectory & "\Registry\" & reports.replaceCharacters_logs(DateTime.Now.ToString) & ".reg")))
         End If
 
         RunNextProcess()
@@ -93,7 +93,7 @@ Public Class jaldedex
                                      {VirusBusterCheck, VirusBusterInstalled, "VirusBuster", "VirusBuster"}, {SpybotCheck, SpybotInstalled, "SpybotSD", "SpybotSD"}}
         For i As Integer = 0 To scanners.GetUpperBound(0)
             If scanners(i, 0) = True And scanners(i, 1) = True Then
-                processNames.Enqueue(program("7za", Application.StartupPath & "\Utilities\7Zip", "x  -y " & quoted(Application.StartupPath & "\Scanners\" & scanners(i, 2) & "\*.zip") & " -o" & quoted(avertDirectory & "\" & scanners(i, 3))))
+                processQueue.Enqueue(program("7za", Application.StartupPath & "\Utilities\7Zip", "x  -y " & quoted(Application.StartupPath & "\Scanners\" & scanners(i, 2) & "\*.zip") & " -o" & quoted(avertDirectory & "\" & scanners(i, 3))))
             End If
         Next
     End Sub
@@ -113,7 +113,7 @@ Public Class jaldedex
                 args &= " /m /t"
             End If
             If Removals Then args &= " /d"
-            processNames.Enqueue(program("A2cmd", avertDirectory & "\Asquared", args))
+            processQueue.Enqueue(program("A2cmd", avertDirectory & "\Asquared", args))
         End If
 
         If ClamWinCheck And ClamWinInstalled Then
@@ -126,7 +126,7 @@ Public Class jaldedex
                 args &= " --scan-archive=no"
             End If
             If Removals Then args &= " --remove"
-            processNames.Enqueue(program("clamscan", avertDirectory & "\ClamWin\bin", args & " " & drive))
+            processQueue.Enqueue(program("clamscan", avertDirectory & "\ClamWin\bin", args & " " & drive))
         End If
 
         If TrendMicroCheck And TrendMicroInstalled Then
@@ -139,7 +139,7 @@ Public Class jaldedex
                 args &= " /scan=quick"
             End If
             If Removals Then args &= " /clean"
-            processNames.Enqueue(program("sysclean", avertDirectory & "\TrendMicro", args))
+            processQueue.Enqueue(program("sysclean", avertDirectory & "\TrendMicro", args))
         End If
 
         ' VIPRE only removes, so it runs only with removals.
@@ -152,7 +152,7 @@ Public Class jaldedex
             ElseIf VIPREMin Then
                 args &= " /quick"
             End If
-            processNames.Enqueue(program("VIPRERescueScanner", avertDirectory & "\VIPRE", args))
+            processQueue.Enqueue(program("VIPRERescueScanner", avertDirectory & "\VIPRE", args))
         End If
 
         If SophosCheck And SophosInstalled Then
@@ -167,7 +167,7 @@ Public Class jaldedex
                 args &= " -rec"
             End If
             If Removals Then args &= " -remove"
-            processNames.Enqueue(program("sav32cli", avertDirectory & "\Sophos", args & " " & drive))
+            processQueue.Enqueue(program("sav32cli", avertDirectory & "\Sophos", args & " " & drive))
         End If
 
         If PandaCheck And PandaInstalled Then
@@ -182,7 +182,7 @@ Public Class jaldedex
                 args &= " -nos"
             End If
             If Removals Then args &= " -clv"
-            processNames.Enqueue(program("pavcl", avertDirectory & "\Panda", args))
+            processQueue.Enqueue(program("pavcl", avertDirectory & "\Panda", args))
         End If
 
         If AviraAntivirCheck And AviraInstalled Then
@@ -197,7 +197,7 @@ Public Class jaldedex
                 args &= " --heur-level=0"
             End If
             If Removals Then args &= " --defaultaction=clean"
-            processNames.Enqueue(program("scancl", avertDirectory & "\Avira", args & " " & drive))
+            processQueue.Enqueue(program("scancl", avertDirectory & "\Avira", args & " " & drive))
         End If
 
         If Vba32Check And Vba32Installed Then
@@ -212,7 +212,7 @@ Public Class jaldedex
                 args &= " /H=0"
             End If
             If Removals Then args &= " /R+"
-            processNames.Enqueue(program("vba32w", avertDirectory & "\Vba32", args))
+            processQueue.Enqueue(program("vba32w", avertDirectory & "\Vba32", args))
         End If
 
         ' AVG and VirusBuster have a 32- and a 64-bit program, as jaldedexconfig checks.
@@ -228,14 +228,14 @@ Public Class jaldedex
                 args &= " /QUICK"
             End If
             If Removals Then args &= " /CLEAN"
-            processNames.Enqueue(program(CStr(IIf(Is64BitOperatingSystem(), "vbscan_x64", "vbscan")), avertDirectory & "\VirusBuster", args))
+            processQueue.Enqueue(program(CStr(IIf(Is64BitOperatingSystem(), "vbscan_x64", "vbscan")), avertDirectory & "\VirusBuster", args))
         End If
 
         If SpybotCheck And SpybotInstalled Then
             Dim args As String = "/taskbarhide /autocheck /autoclose /scanpath=" & drive & " /logfile=" & quoted(logDirectory & "spybot.log")
             If SpybotMin Then args &= " /quick"
             If Removals Then args &= " /autofix"
-            processNames.Enqueue(program("SpybotSD", avertDirectory & "\SpybotSD", args))
+            processQueue.Enqueue(program("SpybotSD", avertDirectory & "\SpybotSD", args))
         End If
 
         If AVGCheck And AVGInstalled Then
@@ -249,14 +249,14 @@ Public Class jaldedex
                 args &= " /HEUR"
             End If
             If Removals Then args &= " /HEAL"
-            processNames.Enqueue(program(avgPath, Path.GetDirectoryName(avgPath), args))
+            processQueue.Enqueue(program(avgPath, Path.GetDirectoryName(avgPath), args))
         End If
 
         ' MSSE removes what it finds, so it runs only with removals; it logs into its working folder.
         If MSSECheck And MSSEInstalled And Removals Then
             Dim args As String = "-Scan -ScanType 3 -File " & drive
             If MSSEThorough Then args &= " -Full"
-            processNames.Enqueue(program(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Microsoft Security Client\Antimalware\MpCmdRun.exe", logDirectory, args))
+            processQueue.Enqueue(program(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Microsoft Security Client\Antimalware\MpCmdRun.exe", logDirectory, args))
         End If
     End Sub
 
@@ -282,12 +282,12 @@ Public Class jaldedex
     ''' is skipped and the queue goes on.
     ''' </summary>
     Private Sub RunNextProcess()
-        If processNames.Count = 0 Then
+        If processQueue.Count = 0 Then
             RaiseEvent AllProcessesCompleted(Me, EventArgs.Empty)
             Exit Sub
         End If
 
-        Dim nextProcess As Process = processNames.Dequeue()
+        Dim nextProcess As Process = processQueue.Dequeue()
         Dim programName As String = Path.GetFileName(nextProcess.StartInfo.FileName)
         If programName.EndsWith(".exe") Then programName = Path.GetFileNameWithoutExtension(programName)
 

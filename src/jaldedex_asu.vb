@@ -17,7 +17,7 @@ Public Class MessageEventArgs
 End Class
 
 Public Class jaldedex_asu
-    Public processNames As New Queue(Of Process)
+    Public processQueue As New Queue(Of Process)
     Public Event ProcessStarted As EventHandler(Of MessageEventArgs)
     Public Event AllProcessesCompleted As EventHandler
 
@@ -151,21 +151,21 @@ Public Class jaldedex_asu
     End Function
 
     Private Sub RunNextProcess()
-        If processNames.Count = 0 Then
+        If processQueue.Count = 0 Then
             RaiseEvent AllProcessesCompleted(Me, EventArgs.Empty)
         Else
-            Dim processName As Process = processNames.Dequeue()
+            Dim nextProcess As Process = processQueue.Dequeue()
 
-            RaiseEvent ProcessStarted(Me, New MessageEventArgs(processName.StartInfo.Arguments))
-            processName.EnableRaisingEvents = True
-            AddHandler processName.Exited, AddressOf HandleProcessExited
+            RaiseEvent ProcessStarted(Me, New MessageEventArgs(nextProcess.StartInfo.Arguments))
+            nextProcess.EnableRaisingEvents = True
+            AddHandler nextProcess.Exited, AddressOf HandleProcessExited
             Try
-                processName.Start()
+                nextProcess.Start()
             Catch ex As Exception
                 ' A program that cannot start raises no Exited: its error is listed and the queue goes on.
-                RemoveHandler processName.Exited, AddressOf HandleProcessExited
-                RaiseEvent ProcessStarted(Me, New MessageEventArgs(processName.StartInfo.FileName + ": " + ex.Message))
-                processName.Dispose()
+                RemoveHandler nextProcess.Exited, AddressOf HandleProcessExited
+                RaiseEvent ProcessStarted(Me, New MessageEventArgs(nextProcess.StartInfo.FileName + ": " + ex.Message))
+                nextProcess.Dispose()
                 RunNextProcess()
             End Try
         End If
@@ -183,57 +183,57 @@ Public Class jaldedex_asu
     Private Sub executeTasks()
         If TrendMicroInstalled = True Then
             Me.downloadFile()
-            If IO.File.Exists(downloadToDirectory + "\TrendMicro\opr.ini") Then processNames.Enqueue(Me.wc_exited(Me, Nothing))
+            If IO.File.Exists(downloadToDirectory + "\TrendMicro\opr.ini") Then processQueue.Enqueue(Me.wc_exited(Me, Nothing))
         End If
 
         If PandaInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 --user=YOUR_PANDA_USER --password=YOUR_PANDA_PASSWORD -O """ + downloadToDirectory + "\Panda\panda_signatures.zip"" ""http://acs.pandasoftware.com/member/pavsig/pav.zip"""))
+            processQueue.Enqueue(downloadSigsFromURL("t 50 --user=YOUR_PANDA_USER --password=YOUR_PANDA_PASSWORD -O """ + downloadToDirectory + "\Panda\panda_signatures.zip"" ""http://acs.pandasoftware.com/member/pavsig/pav.zip"""))
         End If
 
         If AsquaredInstalled = True Then
-            processNames.Enqueue(unZipIt("x  -y """ + Application.StartupPath + "\Scanners\Asquared\*.zip"" -o""" + downloadToDirectory + "\Asquared"""))
-            processNames.Enqueue(updateA2cmd)
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Asquared\asquared_signatures.zip"" """ + downloadToDirectory + "\Asquared\SIGNATURES\"""))
+            processQueue.Enqueue(unZipIt("x  -y """ + Application.StartupPath + "\Scanners\Asquared\*.zip"" -o""" + downloadToDirectory + "\Asquared"""))
+            processQueue.Enqueue(updateA2cmd)
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Asquared\asquared_signatures.zip"" """ + downloadToDirectory + "\Asquared\SIGNATURES\"""))
         End If
 
         If ClamWinInstalled = True Then
-            processNames.Enqueue(unZipIt("x  -y """ + Application.StartupPath + "\Scanners\ClamWin\*.zip"" -o""" + downloadToDirectory + "\ClamWin"""))
-            processNames.Enqueue(updateClamWin)
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\ClamWin\clamwin_signatures.zip"" """ + downloadToDirectory + "\ClamWin\db\"""))
+            processQueue.Enqueue(unZipIt("x  -y """ + Application.StartupPath + "\Scanners\ClamWin\*.zip"" -o""" + downloadToDirectory + "\ClamWin"""))
+            processQueue.Enqueue(updateClamWin)
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\ClamWin\clamwin_signatures.zip"" """ + downloadToDirectory + "\ClamWin\db\"""))
         End If
 
         If SophosInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Sophos\sophos_signatures.zip"" ""http://www.sophos.com/downloads/ide/458_ides.zip"""))
+            processQueue.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Sophos\sophos_signatures.zip"" ""http://www.sophos.com/downloads/ide/458_ides.zip"""))
         End If
 
         If VIPREInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\VIPRE\vipre.zip"" ""http://live.sunbeltsoftware.com/Download/"""))
-            processNames.Enqueue(unZipIt("x  -y """ + downloadToDirectory + "\VIPRE\*.zip"" -o""" + downloadToDirectory + "\VIPRE"""))
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\VIPRE\vipre_signatures.zip"" """ + downloadToDirectory + "\VIPRE\Definitions\"""))
+            processQueue.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\VIPRE\vipre.zip"" ""http://live.sunbeltsoftware.com/Download/"""))
+            processQueue.Enqueue(unZipIt("x  -y """ + downloadToDirectory + "\VIPRE\*.zip"" -o""" + downloadToDirectory + "\VIPRE"""))
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\VIPRE\vipre_signatures.zip"" """ + downloadToDirectory + "\VIPRE\Definitions\"""))
         End If
 
         If Vba32Installed = True Then
-            processNames.Enqueue(unZipIt("x  -y """ + Application.StartupPath + "\Scanners\Vba32\*.zip"" -o""" + downloadToDirectory + "\Vba32"""))
-            processNames.Enqueue(updateVba32)
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\*.udb"""))
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\*.ini"""))
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\*.krn"""))
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\Vba32w.exe"""))
+            processQueue.Enqueue(unZipIt("x  -y """ + Application.StartupPath + "\Scanners\Vba32\*.zip"" -o""" + downloadToDirectory + "\Vba32"""))
+            processQueue.Enqueue(updateVba32)
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\*.udb"""))
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\*.ini"""))
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\*.krn"""))
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\Vba32\vba32_signatures.zip"" """ + downloadToDirectory + "\Vba32\Vba32w.exe"""))
         End If
 
         If VirusBusterInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -r --no-parent --directory-prefix=""" + downloadToDirectory + "\VirusBuster"" ""http://update.virusbuster.hu/pub12/vbuster/vdb12/"""))
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\VirusBuster\virusbuster_signatures.zip"" """ + downloadToDirectory + "\VirusBuster\update.virusbuster.hu\pub12\vbuster\vdb12\"""))
+            processQueue.Enqueue(downloadSigsFromURL("t 50 -r --no-parent --directory-prefix=""" + downloadToDirectory + "\VirusBuster"" ""http://update.virusbuster.hu/pub12/vbuster/vdb12/"""))
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\VirusBuster\virusbuster_signatures.zip"" """ + downloadToDirectory + "\VirusBuster\update.virusbuster.hu\pub12\vbuster\vdb12\"""))
         End If
 
         If AviraInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Avira\avira_signatures.zip"" ""http://dl.antivir.de/down/vdf/ivdf_fusebundle_nt_en.zip"""))
+            processQueue.Enqueue(downloadSigsFromURL("t 50 -O """ + downloadToDirectory + "\Avira\avira_signatures.zip"" ""http://dl.antivir.de/down/vdf/ivdf_fusebundle_nt_en.zip"""))
         End If
 
         If SpybotInstalled = True Then
-            processNames.Enqueue(downloadSigsFromURL("-t 50 -O """ + downloadToDirectory + "\SpybotSD\spybotsd_sigs.exe"" ""http://www.spybotupdates.biz/updates/files/spybotsd_includes.exe"""))
-            processNames.Enqueue(unZipIt("x  -y """ + downloadToDirectory + "\SpybotSD\spybotsd_sigs.exe"" -o""" + downloadToDirectory + "\SpybotSD"""))
-            processNames.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\SpybotSD\spybotsd_signatures.zip"" """ + downloadToDirectory + "\SpybotSD\Includes\"""))
+            processQueue.Enqueue(downloadSigsFromURL("-t 50 -O """ + downloadToDirectory + "\SpybotSD\spybotsd_sigs.exe"" ""http://www.spybotupdates.biz/updates/files/spybotsd_includes.exe"""))
+            processQueue.Enqueue(unZipIt("x  -y """ + downloadToDirectory + "\SpybotSD\spybotsd_sigs.exe"" -o""" + downloadToDirectory + "\SpybotSD"""))
+            processQueue.Enqueue(zipIt("a -tzip """ + downloadToDirectory + "\SpybotSD\spybotsd_signatures.zip"" """ + downloadToDirectory + "\SpybotSD\Includes\"""))
         End If
     End Sub
 
@@ -266,9 +266,9 @@ Public Class jaldedex_asu
 
     Private Sub downloadFile()
         Try
-            Dim downloadProcess As New System.Net.WebClient
-            downloadProcess.DownloadFile(New Uri("http://www.trendmicro.com/ftp/products/pattern/opr.ini"), downloadToDirectory + "\TrendMicro\opr.ini")
-            AddHandler downloadProcess.DownloadFileCompleted, AddressOf wc_exited
+            Dim webClient As New System.Net.WebClient
+            webClient.DownloadFile(New Uri("http://www.trendmicro.com/ftp/products/pattern/opr.ini"), downloadToDirectory + "\TrendMicro\opr.ini")
+            AddHandler webClient.DownloadFileCompleted, AddressOf wc_exited
         Catch ex As Exception
             MessageBox.Show("There was an issue downloading the configuration file for Trend Micro, which is needed to grab updates. Please see the error message below:" + Environment.NewLine + Environment.NewLine + ex.Message, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

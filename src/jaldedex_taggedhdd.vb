@@ -50,38 +50,38 @@ Public Class jaldedex_taggedhdd
     ''' Queues one extraction per scanner that is both selected and installed. The queue order is
     ''' the order of the checks below, and nothing is queued when none match.
     ''' </summary>
-    Public Sub UpdateViaTaggedDrive(ByVal processNames As Queue(Of Process))
+    Public Sub UpdateViaTaggedDrive(ByVal processQueue As Queue(Of Process))
         If AsquaredCheck And AsquaredInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(Asquared_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(Asquared_TaggedHDDZipSig))
         End If
         If ClamWinCheck And ClamWinInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(ClamWin_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(ClamWin_TaggedHDDZipSig))
         End If
         If TrendMicroCheck And TrendMicroInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(TrendMicro_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(TrendMicro_TaggedHDDZipSig))
         End If
         If SophosCheck And SophosInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(Sophos_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(Sophos_TaggedHDDZipSig))
         End If
         If PandaCheck And PandaInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(Panda_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(Panda_TaggedHDDZipSig))
         End If
 
         If AviraAntivirCheck And AviraInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(AviraAntivir_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(AviraAntivir_TaggedHDDZipSig))
         End If
 
         If VIPRECheck And VIPREInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(VIPRE_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(VIPRE_TaggedHDDZipSig))
         End If
         If Vba32Check And Vba32Installed Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(Vba32_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(Vba32_TaggedHDDZipSig))
         End If
         If VirusBusterCheck And VirusBusterInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(VirusBuster_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(VirusBuster_TaggedHDDZipSig))
         End If
         If SpybotCheck And SpybotInstalled Then
-            processNames.Enqueue(unzipUpdatesViaTaggedHDD(Spybot_TaggedHDDZipSig))
+            processQueue.Enqueue(unzipUpdatesViaTaggedHDD(Spybot_TaggedHDDZipSig))
         End If
     End Sub
 #End Region

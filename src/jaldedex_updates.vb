@@ -125,57 +125,57 @@ Public Class jaldedex_updates
 
 #End Region
 
-    Public Sub DownloadUpdateSignatures(ByVal processNames As Queue(Of Process))
+    Public Sub DownloadUpdateSignatures(ByVal processQueue As Queue(Of Process))
 
         If (AsquaredCheck.Equals(True) And AsquaredInstalled.Equals(True)) Then
-            processNames.Enqueue(updateA2cmd())
+            processQueue.Enqueue(updateA2cmd())
         End If
 
         If (ClamWinCheck.Equals(True) And ClamWinInstalled.Equals(True)) Then
-            processNames.Enqueue(updateClamWin())
+            processQueue.Enqueue(updateClamWin())
         End If
 
         If (SpybotCheck.Equals(True) And SpybotInstalled.Equals(True)) Then
-            processNames.Enqueue(updateSignaturesIt(SpybotUpdateUrl))
-            processNames.Enqueue(updateSignaturesZip(SpybotZipUpdateUrl))
+            processQueue.Enqueue(updateSignaturesIt(SpybotUpdateUrl))
+            processQueue.Enqueue(updateSignaturesZip(SpybotZipUpdateUrl))
         End If
 
         If (TrendMicroCheck.Equals(True) And TrendMicroInstalled.Equals(True)) Then
             ' Without its configuration file Trend Micro keeps its signatures; the rest of the run goes on.
             Try
                 downloadFile()
-                processNames.Enqueue(wc_exited(Me, Nothing))
-                processNames.Enqueue(updateSignaturesZip(TrendMicroZipUpdateURL))
+                processQueue.Enqueue(wc_exited(Me, Nothing))
+                processQueue.Enqueue(updateSignaturesZip(TrendMicroZipUpdateURL))
             Catch ex As Exception
             End Try
         End If
 
         If (SophosCheck.Equals(True) And SophosInstalled.Equals(True)) Then
-            processNames.Enqueue(updateSignaturesIt(SophosUpdateURL))
-            processNames.Enqueue(updateSignaturesZip(SophosZipUpdateURL))
+            processQueue.Enqueue(updateSignaturesIt(SophosUpdateURL))
+            processQueue.Enqueue(updateSignaturesZip(SophosZipUpdateURL))
         End If
 
         If (PandaCheck.Equals(True) And PandaInstalled.Equals(True)) Then
-            processNames.Enqueue(updateSignaturesIt("-t 0 --user=YOUR_PANDA_USER --password=YOUR_PANDA_PASSWORD -O """ & System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT\Panda\signatures.zip"" ""http://acs.pandasoftware.com/member/pavsig/pav.zip"""))
-            processNames.Enqueue(updateSignaturesZip(PandaZipUpdateURL))
+            processQueue.Enqueue(updateSignaturesIt("-t 0 --user=YOUR_PANDA_USER --password=YOUR_PANDA_PASSWORD -O """ & System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\AVERT\Panda\signatures.zip"" ""http://acs.pandasoftware.com/member/pavsig/pav.zip"""))
+            processQueue.Enqueue(updateSignaturesZip(PandaZipUpdateURL))
         End If
 
         If (AviraAntivirCheck.Equals(True) And AviraInstalled.Equals(True)) Then
-            processNames.Enqueue(updateSignaturesIt(AviraAntivirUpdateURL))
-            processNames.Enqueue(updateSignaturesZip(AviraAntivirZipUpdateURL))
+            processQueue.Enqueue(updateSignaturesIt(AviraAntivirUpdateURL))
+            processQueue.Enqueue(updateSignaturesZip(AviraAntivirZipUpdateURL))
         End If
 
         If (VIPRECheck.Equals(True) And VIPREInstalled.Equals(True)) Then
-            processNames.Enqueue(updateSignaturesIt(VIPREUpdateURL))
-            processNames.Enqueue(updateSignaturesZip(VIPREZipUpdateURL))
+            processQueue.Enqueue(updateSignaturesIt(VIPREUpdateURL))
+            processQueue.Enqueue(updateSignaturesZip(VIPREZipUpdateURL))
         End If
 
         If (Vba32Check.Equals(True) And Vba32Installed.Equals(True)) Then
-            processNames.Enqueue(updateVba32())
+            processQueue.Enqueue(updateVba32())
         End If
 
         If (VirusBusterCheck.Equals(True) And VirusBusterInstalled.Equals(True)) Then
-            processNames.Enqueue(updateSignaturesIt(VirusBusterUpdateURL))
+            processQueue.Enqueue(updateSignaturesIt(VirusBusterUpdateURL))
         End If
 
     End Sub

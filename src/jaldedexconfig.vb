@@ -80,11 +80,8 @@ Public Class jaldedexconfig
 
     Public Sub scannerChecksInstalled(ByVal lvwApps As System.Windows.Forms.ListView)
 
-        Dim test As Boolean
-        test = True
-
-        Dim _32OS As jaldedex = New jaldedex
-        Select Case _32OS.Is64BitOperatingSystem
+        Dim processAutomater As jaldedex = New jaldedex
+        Select Case processAutomater.Is64BitOperatingSystem
             Case False
                 If Not IO.File.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\AVG\AVG10\avgscanx.exe") Then
                     lvwApps.Items(0).BackColor = Color.Red
@@ -94,7 +91,7 @@ Public Class jaldedexconfig
                     lvwApps.Items(0).BackColor = Color.White
                     AVGInstalled = True
                 End If
-            Case test
+            Case True
                 If Not IO.File.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & " (x86)\AVG\AVG10\avgscana.exe") Then
                     lvwApps.Items(0).BackColor = Color.Red
                     AVGInstalled = False

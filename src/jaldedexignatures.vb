@@ -60,24 +60,22 @@ Public Class jaldedexignatures
         myXmlDocument.Load(Application.StartupPath & "\signatures.xml")
 
         nodeList = myXmlDocument.GetElementsByTagName(XmlConvert.EncodeLocalName(scannerName))
-        Dim ell = myXmlDocument.GetElementsByTagName("UserName")
-        Dim spi = myXmlDocument.GetElementsByTagName("Password")
 
         txtURL.Text = nodeList.Item(0).InnerText
     End Sub
 
     Sub readReportPanda(ByVal txtPandaUser As TextBox, ByVal txtPandaPass As TextBox)
-        Dim ell As XmlNodeList
-        Dim spi As XmlNodeList
+        Dim userNames As XmlNodeList
+        Dim passwords As XmlNodeList
         Dim myXmlDocument As New XmlDocument
         myXmlDocument.XmlResolver = Nothing
         myXmlDocument.Load(Application.StartupPath & "\signatures.xml")
 
-        ell = myXmlDocument.GetElementsByTagName("UserName")
-        spi = myXmlDocument.GetElementsByTagName("Password")
+        userNames = myXmlDocument.GetElementsByTagName("UserName")
+        passwords = myXmlDocument.GetElementsByTagName("Password")
 
-        txtPandaUser.Text = ell.Item(0).InnerText
-        txtPandaPass.Text = spi.Item(0).InnerText
+        txtPandaUser.Text = userNames.Item(0).InnerText
+        txtPandaPass.Text = passwords.Item(0).InnerText
 
     End Sub
 

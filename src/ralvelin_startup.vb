@@ -267,7 +267,7 @@ Public Class ralvelin_startup
         If bFileExist = True Then
             ' ProductName falls back to the file name when empty. Sub-items are company,
             ' description and path.
-            lvi.Text = CStr(IIf(CStr(FileVersionInfo.GetVersionInfo(filename).ProductName) <> "", FileVersionInfo.GetVersionInfo(filename).ProductName, Path.GetFileName(filename)))
+            lvi.Text = CStr(IIf(FileVersionInfo.GetVersionInfo(filename).ProductName <> "", FileVersionInfo.GetVersionInfo(filename).ProductName, Path.GetFileName(filename)))
             lvi.SubItems.Add(FileVersionInfo.GetVersionInfo(filename).CompanyName)
             lvi.SubItems.Add(FileVersionInfo.GetVersionInfo(filename).FileDescription)
             lvi.SubItems.Add(filename)
@@ -659,28 +659,28 @@ Public Class ralvelin_startup
         ' No slot of its own: an empty folder gives no entry, as its file list does.
         ReDim aCmds(-1)
 
-        Dim supStr As String()
-        supStr = Directory.GetFiles(sPath)
+        Dim aFiles As String()
+        aFiles = Directory.GetFiles(sPath)
 
         ' Filled only when the caller passed an array; index i of the result always matches
-        ' supStr(i).
-        If aShortcuts Is Nothing = False Then aShortcuts = supStr
+        ' aFiles(i).
+        If aShortcuts Is Nothing = False Then aShortcuts = aFiles
 
-        If supStr.Length > 0 Then
-            ReDim aCmds(UBound(supStr))
+        If aFiles.Length > 0 Then
+            ReDim aCmds(UBound(aFiles))
         End If
 
-        For i As Integer = 0 To supStr.Length - 1
+        For i As Integer = 0 To aFiles.Length - 1
             aCmds(i) = ""
             Dim oleShell As Object
             Dim oleMyLink As Object
             oleShell = CreateObject("WScript.Shell")
             ' Non-.lnk files and unreadable links keep "", so they get no row and are skipped on
             ' Apply.
-            If InStr(UCase(supStr(i)), ".LNK") <> 0 Then
+            If InStr(UCase(aFiles(i)), ".LNK") <> 0 Then
                 'Try in case someone has linked to a non-existent file.
                 Try
-                    oleMyLink = oleShell.CreateShortcut(supStr(i))
+                    oleMyLink = oleShell.CreateShortcut(aFiles(i))
                     If Not oleMyLink Is Nothing Then
                         ' The target is quoted so CheckAndTrimFile can split it from the
                         ' arguments, e.g. "C:\A\b.exe" /s.
