@@ -17,8 +17,8 @@ Public Class jaldedex_logs
             End If
         End If
 
-        For Each dir As String In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\Logs\IndividualLogs\" + _path)
-            Dim info As New IO.FileInfo(dir)
+        For Each logFile As String In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\Logs\IndividualLogs\" + _path)
+            Dim info As New IO.FileInfo(logFile)
             Dim item As New ListViewItem
             item.Text = info.Name
             item.Tag = info.FullName
@@ -32,9 +32,9 @@ Public Class jaldedex_logs
 
     Public Sub moveRenameVIPRElog()
         Dim vipreLogFindStr As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\VIPRE"
-        For Each files As String In IO.Directory.GetFiles(vipreLogFindStr)
-            If files.Contains(".csv") Then
-                Dim info As New IO.FileInfo(files)
+        For Each vipreFile As String In IO.Directory.GetFiles(vipreLogFindStr)
+            If vipreFile.Contains(".csv") Then
+                Dim info As New IO.FileInfo(vipreFile)
                 ' Every csv is added to the one vipre.log, so a second one does not meet an existing file.
                 IO.File.AppendAllText(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\AVERT\Logs\IndividualLogs\" + replaceCharacters(StartDateTime) + "\vipre.log", IO.File.ReadAllText(info.FullName))
                 IO.File.Delete(info.FullName)

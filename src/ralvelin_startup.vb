@@ -344,7 +344,7 @@ Public Class ralvelin_startup
 
     Private Function CreateShortcut(ByVal sShortcutNameAndPath As String, ByVal sCmd As String) As Boolean
         Dim bOK As Boolean
-        Dim sDecriptor As String
+        Dim sDescriptor As String
 
         'try to create shortcut
         'if file exist then means file already been loaded
@@ -353,12 +353,12 @@ Public Class ralvelin_startup
 
         Dim sTmp As String = sShortcutNameAndPath
         ' sTmp starts as "item|backup|path"; after two cuts it holds only the shortcut path.
-        sDecriptor = TrimLeftCell(sTmp, "|")
+        sDescriptor = TrimLeftCell(sTmp, "|")
         sSource = TrimLeftCell(sTmp, "|")
 
         ' Strings from the startupreg branch hold no "|", so the descriptor comes back empty and
         ' the caller writes the Run value back with AddKey instead of making a shortcut.
-        If sDecriptor = "" Then
+        If sDescriptor = "" Then
             'return OK to decide if need to check the
             '     - registry available
             Return False
@@ -383,7 +383,7 @@ Public Class ralvelin_startup
                 .TargetPath = sCmd
                 .Arguments = sArguments
                 .WindowStyle = 1
-                .Description = sDecriptor
+                .Description = sDescriptor
 
                 'The name of the directory that contains the target
                 .WorkingDirectory = Path.GetDirectoryName(sCmd)
